@@ -22,9 +22,7 @@ namespace AsBerUserData.GeneratedModels
         {
             if (!optionsBuilder.IsConfigured)
             {
-                // This fixed path must match the one CreateUserDB builds from
-                // CommonApplicationData, or the context opens a different file.
-                optionsBuilder.UseSqlite(@"Filename=C:\ProgramData\RENBEDOR_Asphalt_Berechnung\UserData.sqlite");
+                optionsBuilder.UseSqlite("Filename=" + System.IO.Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData), "RENBEDOR_Asphalt_Berechnung", "UserData.sqlite"));
             }
         }
 
