@@ -360,7 +360,7 @@ namespace Telerik.WinControls.UI
 
         public RadCheckedDropDownList()
         {
-            var arrow = new Button { Dock = DockStyle.Right, FlatStyle = FlatStyle.Flat, Text = "▾", Width = 18, TabStop = false };
+            var arrow = new ArrowButton { Dock = DockStyle.Right, Width = 17 };
             arrow.Click += (s, e) => ShowPopup();
             box.MouseDown += (s, e) => { if (box.ReadOnly) ShowPopup(); };
             box.TextChanged += (s, e) => OnTextChanged(e);
@@ -451,6 +451,12 @@ namespace Telerik.WinControls.UI
         {
             if (disposing) popup?.Dispose();
             base.Dispose(disposing);
+        }
+
+        private class ArrowButton : Control
+        {
+            protected override void OnPaint(PaintEventArgs e) =>
+                ControlPaint.DrawComboButton(e.Graphics, ClientRectangle, Enabled ? ButtonState.Normal : ButtonState.Inactive);
         }
     }
 }

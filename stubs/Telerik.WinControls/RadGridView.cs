@@ -210,7 +210,8 @@ namespace Telerik.WinControls.UI
                 var args = new CellFormattingEventArgs(cell);
                 CellFormatting?.Invoke(this, args);
                 ViewCellFormatting?.Invoke(this, args);
-                e.CellStyle.Padding = cell.Padding;
+                // Rows keep their height, so only the side padding is taken: Mono's cells draw no text with vertical padding.
+                e.CellStyle.Padding = new Padding(cell.Padding.Left, 0, cell.Padding.Right, 0);
             };
             grid.CellParsing += (s, e) =>
             {
