@@ -145,14 +145,6 @@ namespace Telerik.WinControls.UI
             combo = new DropDownCombo { Dock = DockStyle.Fill, Owner = this };
             combo.SelectedIndexChanged += (s, e) => { if (!syncing) Select(combo.SelectedIndex, false); };
             combo.TextChanged += (s, e) => OnTextChanged(e);
-            combo.DropDown += (s, e) =>
-            {
-                DropDownListElement.Popup.Width = combo.DropDownWidth;
-                DropDownListElement.Popup.Height = combo.DropDownHeight;
-                if (OnPopupOpening()) combo.DropDownWidth = Math.Max(Width, DropDownListElement.Popup.Width);
-                else combo.DroppedDown = false;
-            };
-            combo.DropDownClosed += (s, e) => { OnPopupClosing(); OnPopupClosed(); };
             Controls.Add(combo);
         }
 
@@ -287,9 +279,41 @@ namespace Telerik.WinControls.UI
 
         public void EndInit() { }
 
+        /// <summary>Raises PopupOpening and sizes the list as its handlers asked; false if they cancelled.</summary>
+        private bool OpenList()
+        {
+            DropDownListElement.Popup.Width = combo.DropDownWidth;
+            DropDownListElement.Popup.Height = combo.DropDownHeight;
+            if (!OnPopupOpening()) return false;
+            combo.DropDownWidth = Math.Max(Width, DropDownListElement.Popup.Width);
+            return true;
+        }
+
         private class DropDownCombo : ComboBox
         {
             internal RadDropDownList Owner;
+            private bool opened;
+
+            // Mono lays the list out as the mouse goes down, so PopupOpening comes before that.
+            protected override void OnMouseDown(MouseEventArgs e)
+            {
+                if (!DroppedDown && !(opened = Owner.OpenList())) return;
+                base.OnMouseDown(e);
+                opened = false;
+            }
+
+            protected override void OnDropDown(EventArgs e)
+            {
+                if (!opened && !Owner.OpenList()) DroppedDown = false;
+                else base.OnDropDown(e);
+            }
+
+            protected override void OnDropDownClosed(EventArgs e)
+            {
+                base.OnDropDownClosed(e);
+                Owner.OnPopupClosing();
+                Owner.OnPopupClosed();
+            }
 
             protected override void OnMouseWheel(MouseEventArgs e)
             {
@@ -423,19 +447,26 @@ namespace Telerik.WinControls.UI
 
         private void ShowPopup()
         {
+            if (popup?.Visible == true) return;
+            var list = new CheckedListBox { BorderStyle = BorderStyle.FixedSingle, CheckOnClick = true, Font = Font, IntegralHeight = false };
             DropDownPopupForm size = DropDownListElement.Popup;
             size.Width = Width;
-            size.Height = Math.Min(200, (Items.Count + 1) * DropDownListElement.ItemHeight + 4);
-            if (popup?.Visible == true || !OnPopupOpening()) return;
+            size.Height = Math.Min(200, (Items.Count + 1) * list.ItemHeight + 4);
+            if (!OnPopupOpening())
+            {
+                list.Dispose();
+                return;
+            }
             popup?.Dispose();
-            popupList = new CheckedListBox { BorderStyle = BorderStyle.None, CheckOnClick = true, IntegralHeight = false };
+            popupList = list;
             popupList.ItemCheck += (s, e) =>
             {
                 if (!filling) ((RadCheckedListDataItem)popupList.Items[e.Index]).Checked = e.NewValue == CheckState.Checked;
             };
             ShowItems();
-            var host = new ToolStripControlHost(popupList) { AutoSize = false, Margin = Padding.Empty, Padding = Padding.Empty, Size = new Size(size.Width, size.Height) };
-            popup = new ToolStripDropDown { Padding = Padding.Empty };
+            popupList.Size = new Size(size.Width, size.Height);
+            var host = new ToolStripControlHost(popupList) { AutoSize = false, Margin = Padding.Empty, Padding = Padding.Empty, Size = popupList.Size };
+            popup = new ToolStripDropDown { AutoSize = false, Padding = Padding.Empty, Size = host.Size + new Size(2, 2) };
             popup.Items.Add(host);
             popup.Closing += (s, e) =>
             {

@@ -78,9 +78,9 @@ namespace Telerik.WinControls
 
         public Color ForeColor { get => foreColor; set { foreColor = value; Apply(); } }
 
-        public Font Font => view?.Font ?? Control.DefaultFont;
+        public Font Font => View?.Font ?? Control.DefaultFont;
 
-        public Size Size => view?.Size ?? Size.Empty;
+        public Size Size => View?.Size ?? Size.Empty;
 
         // Layout and painting details of Telerik's element tree; kept, the Windows Forms layout does the work.
         public Padding Margin { get; set; }

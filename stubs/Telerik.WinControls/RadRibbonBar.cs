@@ -43,7 +43,7 @@ namespace Telerik.WinControls.UI
 
     public class RadRibbonBarGroup : RadItem
     {
-        private readonly FlowLayoutPanel buttons = new FlowLayoutPanel { AutoSize = true, Dock = DockStyle.Fill, WrapContents = false };
+        private readonly FlowLayoutPanel buttons = new FlowLayoutPanel { AutoSize = true, AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink, Location = new Point(3, 16), WrapContents = false };
 
         public RadRibbonBarGroup() => Items = new RadItemCollection(() => buttons);
 

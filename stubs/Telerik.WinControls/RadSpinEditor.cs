@@ -62,7 +62,6 @@ namespace Telerik.WinControls.UI
                 }
             };
             box.MouseWheel += (s, e) => { if (SpinElement.EnableMouseWheel) Spin(e.Delta > 0); };
-            box.Leave += (s, e) => Commit();
             Controls.Add(box);
             Controls.Add(spin);
             BackColor = SystemColors.Window;
@@ -165,6 +164,18 @@ namespace Telerik.WinControls.UI
         }
 
         private void ShowValue() => box.Text = isNull ? "" : value.ToString("F" + decimalPlaces, CultureInfo.CurrentCulture);
+
+        protected override void OnGotFocus(EventArgs e)
+        {
+            base.OnGotFocus(e);
+            box.Focus();
+        }
+
+        protected override void OnLeave(EventArgs e)
+        {
+            Commit();
+            base.OnLeave(e);
+        }
 
         protected override void OnBackColorChanged(EventArgs e)
         {
