@@ -143,7 +143,7 @@ namespace Telerik.WinControls.UI
             Size = new Size(125, 20);
             if (this is RadCheckedDropDownList) return;
             combo = new DropDownCombo { Dock = DockStyle.Fill, Owner = this };
-            combo.SelectedIndexChanged += (s, e) => { if (!syncing) Select(combo.SelectedIndex, false); };
+            combo.SelectedIndexChanged += (s, e) => { if (!syncing) SelectPosition(combo.SelectedIndex, false); };
             combo.TextChanged += (s, e) => OnTextChanged(e);
             Controls.Add(combo);
         }
@@ -168,7 +168,7 @@ namespace Telerik.WinControls.UI
                 if (value is IEnumerable data)
                     foreach (object item in data) Items.Add(CreateItem(item));
                 ShowItems();
-                Select(Items.Count > 0 ? 0 : -1, true);
+                SelectPosition(Items.Count > 0 ? 0 : -1, true);
             }
         }
 
@@ -185,19 +185,19 @@ namespace Telerik.WinControls.UI
 
         public string ValueMember { get; set; }
 
-        public int SelectedIndex { get => index; set => Select(value, false); }
+        public int SelectedIndex { get => index; set => SelectPosition(value, false); }
 
         public RadListDataItem SelectedItem
         {
             get => index < 0 ? null : Items[index];
-            set => Select(Items.IndexOf(value), false);
+            set => SelectPosition(Items.IndexOf(value), false);
         }
 
         /// <summary>The selected entry's value; setting it selects the entry whose value equals it.</summary>
         public object SelectedValue
         {
             get => SelectedItem?.Value;
-            set => Select(Items.FindIndex(item => Equals(item.Value, value)), false);
+            set => SelectPosition(Items.FindIndex(item => Equals(item.Value, value)), false);
         }
 
         /// <summary>Shown by Telerik while nothing is selected; the combo box stays empty.</summary>
@@ -245,7 +245,7 @@ namespace Telerik.WinControls.UI
             syncing = false;
         }
 
-        private void Select(int position, bool always)
+        private void SelectPosition(int position, bool always)
         {
             if (position >= Items.Count) position = -1;
             if (position == index && !always) return;

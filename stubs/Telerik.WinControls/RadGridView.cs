@@ -127,7 +127,7 @@ namespace Telerik.WinControls.UI
     public enum GridViewAutoSizeColumnsMode { None, Fill }
 
     [Flags]
-    public enum BestFitColumnMode { None = 0, HeaderCells = 1, DataCells = 2, DisplayedDataCells = 4, DisplayedCells = 8, SummaryRowCells = 16, FilterCells = 32, SystemCells = 64, AllCells = 127 }
+    public enum BestFitColumnMode { None = 0, HeaderCells = 1, DataCells = 2, DisplayedCells = 8 }
 
     /// <summary>Settings of the grid's rows and columns, passed on to the DataGridView.</summary>
     public class GridViewTemplate : ISupportInitialize
