@@ -445,10 +445,9 @@ namespace AsBer.Qualitaetsabzuege
                 // The layer's own percentage overrides the passed default, and either one becomes
                 // a fraction: 5 becomes 0.05.
                 var abzugRVS = sm.MaxMischgutAbzug.HasValue ? sm.MaxMischgutAbzug.Value / 100D : maxAbzugRVS / 100D;
-                // Einheitspreis must have a value, or .Value throws. The limit is rounded to cents
-                // with halves away from zero: 1000 m² × 10 × 0.05 gives 500, and 0.125 would
-                // become 0.13.
-                abzuegeKalkuliert = Math.Round(bk.Prueflosflaeche * sm.Einheitspreis!.Value * abzugRVS, 2, MidpointRounding.AwayFromZero);
+                // The limit is rounded to cents with halves away from zero: 1000 m² × 10 × 0.05
+                // gives 500, and 0.125 would become 0.13.
+                abzuegeKalkuliert = Math.Round(bk.Prueflosflaeche * (double)sm.Einheitspreis * abzugRVS, 2, MidpointRounding.AwayFromZero);
                 // The limit is negated so it shares the sign of the deduction sums it is compared
                 // with.
                 abzuegeKalkuliert *= (-1);

@@ -57,7 +57,7 @@ namespace AsBer.Qualitaetsabzuege
                 // Caps are stored as fractions and were scaled to percent above, hence the
                 // division by 100 here. Example: area 500, unit price 12.40, cap 3 % gives 186.00,
                 // applied as -186.00.
-                double maxAbzug = Math.Round(boh.Prueflosflaeche * sm.Einheitspreis.Value * deckelungSchicht / 100, 2, MidpointRounding.AwayFromZero);
+                double maxAbzug = Math.Round(boh.Prueflosflaeche * (double)sm.Einheitspreis * deckelungSchicht / 100, 2, MidpointRounding.AwayFromZero);
                 maxAbzug *= -1;
 
                 // Deductions are negative, so Math.Max picks the smaller deduction, limiting each
@@ -90,7 +90,7 @@ namespace AsBer.Qualitaetsabzuege
                     // declaration, so each analysis is limited by the whole declaration's cap, not
                     // by its own area. Example: areas 400 and 600, unit price 10, 5 % gives a cap
                     // of -500.00 for each.
-                    double maxAbzug = Math.Round(mgSumPruefflache * sm.Einheitspreis.Value * prozent, 2, MidpointRounding.AwayFromZero);
+                    double maxAbzug = Math.Round(mgSumPruefflache * (double)sm.Einheitspreis * prozent, 2, MidpointRounding.AwayFromZero);
                     maxAbzug *= -1;
 
                     abzugMischgut += Math.Max(abzugTemp, maxAbzug);
@@ -146,7 +146,7 @@ namespace AsBer.Qualitaetsabzuege
         {
             // The project cap is a percentage of layer area times unit price, made negative to
             // match the deductions.
-            double abzug = sm.Flaeche * sm.Einheitspreis.Value * anforderungControl.Abzug / 100;
+            double abzug = sm.Flaeche * (double)sm.Einheitspreis * anforderungControl.Abzug / 100;
             abzug *= -1;
             qaGesamtControl.AbzugMax = abzug;
         }

@@ -7,6 +7,7 @@ using System.Collections.Generic;
 using System.Linq;
 using System.Windows.Forms;
 using Telerik.WinControls.UI;
+using ZenmeVia;
 using ZenmeVia.Helpers;
 
 namespace AsBer.UserControls

@@ -410,7 +410,7 @@ namespace AsBer.UserControls
         /// </summary>
         /// <param name="sollwert">Sollwertdaten</param>
         /// <param name="setEventHandler">Legt fest, ob nach dem Laden die Ereignis-Handler geladen werden sollen</param>
-        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler)
+        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler = true)
         {
             // Each contract value replaces its RVS value one field at a time. A missing value
             // clears its editor, and the effective value falls back to the RVS field kept by

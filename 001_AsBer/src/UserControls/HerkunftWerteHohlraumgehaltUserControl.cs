@@ -3,7 +3,7 @@ using System.Windows.Forms;
 
 using AsBerData.Models;
 
-using static AsBer.MGA;
+using AsBer.MGA;
 
 namespace AsBer.UserControls
 {

@@ -306,7 +306,7 @@ namespace AsBer.UserControls
         /// override if there is one, otherwise the RVS value. Example: no stored SollwertAbsolut
         /// and an RVS value of 50 gives an empty editor and 50 as the applicable value.
         /// </summary>
-        internal void LoadData(AsBerData.Models.CustomSollwertModel sollwert, bool setEventHandler)
+        internal void LoadData(AsBerData.Models.CustomSollwertModel sollwert, bool setEventHandler = true)
         {
             if (sollwert.SollwertAbsolut.HasValue)
             {

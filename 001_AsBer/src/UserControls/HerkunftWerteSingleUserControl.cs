@@ -303,7 +303,7 @@ namespace AsBer.UserControls
                 // defaults.
                 if (UseMax)
                 {
-                    return new MGA.HerkunftWerte()
+                    return new AsBer.MGA.HerkunftWerte()
                     {
                         SollwertOberGrenze = Sollwert,
                         KeineUebernahmeOberGrenze = KeineUebernahme,
@@ -311,7 +311,7 @@ namespace AsBer.UserControls
                     };
                 }
 
-                return new MGA.HerkunftWerte()
+                return new AsBer.MGA.HerkunftWerte()
                 {
                     SollwertUnterGrenze = Sollwert,
                     KeineUebernahmeUnterGrenze = KeineUebernahme,
@@ -363,7 +363,7 @@ namespace AsBer.UserControls
             Abzugsfaktor = abzugsfaktor;
         }
 
-        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler)
+        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler = true)
         {
             // UseMax decides whether the Ober or the Unter fields of the model are read. The other
             // pair is ignored.

@@ -165,11 +165,11 @@ namespace AsBer.UserControls
         /// This builds a new object on each read from the applicable values, not the RVS ones. The
         /// minimum deduction is whatever was last applied, which is 0 if nothing set it.
         /// </summary>
-        public MGA.HerkunftWerte ErstpruefungValues
+        public AsBer.MGA.HerkunftWerte ErstpruefungValues
         {
             get
             {
-                return new MGA.HerkunftWerte()
+                return new AsBer.MGA.HerkunftWerte()
                 {
                     SollwertOberGrenze = SollwertOberGrenze,
                     KeineUebernahmeOberGrenze = KeineUebernahmeOberGrenze,
@@ -246,7 +246,7 @@ namespace AsBer.UserControls
         /// each call with true adds the handlers again and every change would then raise
         /// HerkunftWerteChanged more than once.
         /// </summary>
-        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler)
+        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler = true)
         {
             if (sollwert.SollwertOberGrenze.HasValue)
             {

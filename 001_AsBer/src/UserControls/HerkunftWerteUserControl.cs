@@ -450,7 +450,7 @@ namespace AsBer.UserControls
         /// each call with true subscribes every handler again and the change event then fires once
         /// per subscription.
         /// </summary>
-        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler)
+        internal void LoadData(CustomSollwertModel sollwert, bool setEventHandler = true)
         {
             if (sollwert.SollwertUnterGrenze is not null)
             {

@@ -256,7 +256,7 @@ namespace AsBer.UserControls
         this.tlpMain.RowStyles.Add(new RowStyle(SizeType.Absolute, 30));
         tlpMain.RowCount++;
         // Measured values are capped at 100.
-        RadSpinEditorEnhanced seEPIst = Utils.GetSpinEditor(intDecimalPlaces, max: 100);
+        RadSpinEditorEnhanced seEPIst = Utils.GetSpinEditor(intDecimalPlaces, maxValue: 100);
         seEPIst.Increment = seEPVon.Increment;
         var lblSollMin = Utils.GetLabel(string.Empty, ContentAlignment.MiddleCenter);
         var lblSollMax = Utils.GetLabel(string.Empty, ContentAlignment.MiddleCenter);

@@ -208,7 +208,10 @@ namespace AsBerData.Models
         /// </summary>
         public object Clone()
         {
-            return ProtoBuf.Serializer.DeepClone(this);
+            var clone = ProtoBuf.Serializer.DeepClone(this);
+            // The declarations' back-reference is not serialized, so it is set to the clone again.
+            clone.LstLeistungserklaerungen?.ForEach(x => x.SchichtModel = clone);
+            return clone;
         }
     }
 }

@@ -129,7 +129,7 @@ namespace AsBer.UserControls.MGA
 
             var lbl = Utils.GetLabel(nummerMGA.ToString(), System.Drawing.ContentAlignment.MiddleCenter);
             tlp.Controls.Add(lbl, 0, tlp.RowCount - 1);
-            var txt = Utils.GetTextbox(text: mga.Bezeichnung, width: 150);
+            var txt = Utils.GetTextbox(txt: mga.Bezeichnung, width: 150);
             tlp.Controls.Add(txt, 1, tlp.RowCount - 1);
 
             var se = Utils.GetSpinEditor(2, 10000000, 0, 110);

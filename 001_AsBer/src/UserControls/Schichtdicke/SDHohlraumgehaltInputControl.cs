@@ -238,7 +238,7 @@ namespace AsBer.UserControls.Schichtdicke
                 abzug *= -1; // immer negativ anzeigen
 
                 data.BK.AbzugHohlraumgehalt = (double?)abzug;
-                data.AbzugInfo = new MGA.LEAbzugInfoData
+                data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData
                 {
                     Abzug = abzug,
                     Abzugsfaktor = dblAbzugsFaktor,
