@@ -102,22 +102,22 @@ namespace AsBer
 
             ribbonBar.HelpButton.Click += new EventHandler(HelpButton_Click);
 
-            SetupRENBEDORButtons(btnRENBEDORServicebereich, RENBEDORLinkTyp.RENBEDORServiceAbo);
-            SetupRENBEDORButtons(btnRENBEDORNewsletter, RENBEDORLinkTyp.RENBEDORNewsletter);
-            SetupRENBEDORButtons(btnRENBEDORShop, RENBEDORLinkTyp.RENBEDORShop);
-            SetupRENBEDORButtons(btnRENBEDORVeranstaltungen, RENBEDORLinkTyp.RENBEDORVeranstaltungen);
-            SetupRENBEDORButtons(btnRENBEDORPublikationen, RENBEDORLinkTyp.RENBEDORPublikationen);
-            SetupRENBEDORButtons(btnFSVRVE, RENBEDORLinkTyp.RENBEDORRigLinie);
-            SetupRENBEDORButtons(btnFSVRVS, RENBEDORLinkTyp.RENBEDORRisAsfinag);
-            SetupRENBEDORButtons(btnRENBEDORWoerterbuch, RENBEDORLinkTyp.RENBEDORWoerterbuch);
-            SetupRENBEDORButtons(btnRENBEDORLeistungsbeschreibungen, RENBEDORLinkTyp.FSVLBBITStabil);
-            SetupRENBEDORButtons(btnRENBEDORAuthentInterpret, RENBEDORLinkTyp.RENBEDORToolRENBEDOROffline);
-            SetupRENBEDORButtons(btnRENBEDOROrganisation, RENBEDORLinkTyp.RENBEDOROrganisation);
-            SetupRENBEDORButtons(btnInfoHomepage, RENBEDORLinkTyp.RENBEDORHomepage);
-            SetupRENBEDORButtons(btnInfoKontakt, RENBEDORLinkTyp.RENBEDORKontakt);
-            SetupRENBEDORButtons(btnInfoAGBs, RENBEDORLinkTyp.FSVAGB);
-            SetupRENBEDORButtons(btnInfoInfo, RENBEDORLinkTyp.RENBEDORInfo);
-            SetupRENBEDORButtons(btnInfoHilfe, RENBEDORLinkTyp.RENBEDORHilfe);
+            SetupRENBEDORButtons(btnRENBEDORServicebereich, RENBEDORLinkTyp.ServicebereichAbo);
+            SetupRENBEDORButtons(btnRENBEDORNewsletter, RENBEDORLinkTyp.Newsletter);
+            SetupRENBEDORButtons(btnRENBEDORShop, RENBEDORLinkTyp.Shop);
+            SetupRENBEDORButtons(btnRENBEDORVeranstaltungen, RENBEDORLinkTyp.Veranstaltungen);
+            SetupRENBEDORButtons(btnRENBEDORPublikationen, RENBEDORLinkTyp.Publikationen);
+            SetupRENBEDORButtons(btnFSVRVE, RENBEDORLinkTyp.RVE);
+            SetupRENBEDORButtons(btnFSVRVS, RENBEDORLinkTyp.RVS);
+            SetupRENBEDORButtons(btnRENBEDORWoerterbuch, RENBEDORLinkTyp.Woerterbuch);
+            SetupRENBEDORButtons(btnRENBEDORLeistungsbeschreibungen, RENBEDORLinkTyp.Leistungsbeschreibungen);
+            SetupRENBEDORButtons(btnRENBEDORAuthentInterpret, RENBEDORLinkTyp.AuthentischeInterpretationen);
+            SetupRENBEDORButtons(btnRENBEDOROrganisation, RENBEDORLinkTyp.Organisation);
+            SetupRENBEDORButtons(btnInfoHomepage, RENBEDORLinkTyp.Homepage);
+            SetupRENBEDORButtons(btnInfoKontakt, RENBEDORLinkTyp.Kontakt);
+            SetupRENBEDORButtons(btnInfoAGBs, RENBEDORLinkTyp.AGB);
+            SetupRENBEDORButtons(btnInfoInfo, RENBEDORLinkTyp.Info);
+            SetupRENBEDORButtons(btnInfoHilfe, RENBEDORLinkTyp.Hilfe);
         }
 
         #endregion Constructor
@@ -166,7 +166,7 @@ namespace AsBer
                 RENBEDORLinkTyp lnkTyp = (RENBEDORLinkTyp)((RadButtonElement)sender).Tag;
                 switch (lnkTyp)
                 {
-                    case RENBEDORLinkTyp.FSVAGB:
+                    case RENBEDORLinkTyp.AGB:
                         try
                         {
                             // The terms and the help are shown as PDFs inside the application
@@ -183,7 +183,7 @@ namespace AsBer
                         }
                         break;
 
-                    case RENBEDORLinkTyp.RENBEDORInfo:
+                    case RENBEDORLinkTyp.Info:
                         using (InfoForm frm = new InfoForm())
                         {
                             frm.StartPosition = FormStartPosition.CenterParent;
@@ -191,7 +191,7 @@ namespace AsBer
                         }
                         break;
 
-                    case RENBEDORLinkTyp.RENBEDORHilfe:
+                    case RENBEDORLinkTyp.Hilfe:
                         try
                         {
                             using (PDFForm frm = new PDFForm("AsBer_Hilfe.pdf", " - Hilfe"))
@@ -595,7 +595,8 @@ namespace AsBer
 
             // The size is saved as for FormWindowState.Normal, so the next start restores a normal
             // window.
-            AsBer.Properties.Settings.Default.MainFormSettings = this.SaveFormSize(FormWindowState.Normal);
+            AsBer.Properties.Settings.Default.MainFormSettings = ObratorRadHelpers.SaveFormSize(this);
+            AsBer.Properties.Settings.Default.MainFormSettings.FormWinState = FormWindowState.Normal;
             AsBer.Properties.Settings.Default.Save();
         }
 

@@ -22,6 +22,11 @@ namespace AsBer.ZuordnungTP
 
 		private int prevSelectedLENummer = -1;
 
+		/// <summary>
+		/// Is false while a test's stored mix-analysis count is shown, so the count handler keeps it.
+		/// </summary>
+		private bool bCallEventHandler = true;
+
 		public ZuordnungTPMGAAddEdit(SchichtModel _sm)
 		{
 			InitializeComponent();
