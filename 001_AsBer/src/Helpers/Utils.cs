@@ -207,17 +207,17 @@ namespace AsBer.Helpers
         /// <summary>
         /// Bietet die Möglichkeit zur Berechnung der maximalen Vergütung.
         /// </summary>
-        internal static (double, double, double, double) GetMischgutAbzugVerguetung(SchichtModel sm, double dblMaxVerguetungMehrverbrauch)
+        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg) GetMischgutAbzugVerguetung(SchichtModel sm, double dblMaxVerguetungMehrverbrauch)
         {
             List<BohrkernModel> lstData = sm.LstBohrkerne;
-            (double Verguetung, double Deckungsflaeche, double BKAbzug, double IMAbzug, _, _, _, _) = GetMischgutAbzug((double)sm.Einheitspreis, dblMaxVerguetungMehrverbrauch, lstData);
-            return (Verguetung, Deckungsflaeche, BKAbzug, IMAbzug);
+            (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, _, _, _, _, _, _) = GetMischgutAbzug((double)sm.Einheitspreis, dblMaxVerguetungMehrverbrauch, lstData);
+            return (abzugVerguetung, abzugVerguetungQM, abzugVerguetungTonnen, mischgutgewichtDB_kg);
         }
 
         /// <summary>
         /// Bietet die Möglichkeit zur Berechnung der maximalen Vergütung.
         /// </summary>
-        internal static (double Verguetung, double Deckungsflaeche, double BKAbzug, double IMAbzug, double TonnageBK, double TonnageIM, double TonnageM2, (double Einbaumenge, double MaxToleranzBK, double MaxToleranzIM)) GetMischgutAbzugVerguetung(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<AsBer.Schichtdicke.SDMischgutverbrauchData> lstSDMGData)
+        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, double sumeSoll, double sumeSollQM, double sumeIst, double sumeIstQM, double mehrverbrauchTonnen, double mehrverbrauchQM) GetMischgutAbzugVerguetung(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<AsBer.Schichtdicke.SDMischgutverbrauchData> lstSDMGData)
         {
             // This reduces the thickness data to its cores, so both overloads share one
             // calculation.
@@ -228,7 +228,7 @@ namespace AsBer.Helpers
         /// <summary>
         /// Bietet die Möglichkeit zur Berechnung der maximalen Vergütung.
         /// </summary>
-        internal static (double Verguetung, double Deckungsflaeche, double BKAbzug, double IMAbzug, double TonnageBK, double TonnageIM, double TonnageM2, (double Einbaumenge, double MaxToleranzBK, double MaxToleranzIM)) GetMischgutAbzug(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<BohrkernModel> lstData)
+        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, double sumeSoll, double sumeSollQM, double sumeIst, double sumeIstQM, double mehrverbrauchTonnen, double mehrverbrauchQM) GetMischgutAbzug(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<BohrkernModel> lstData)
         {
             // Only cores not marked KeineUebernahme and with a value count toward each sum. Every
             // sum is rounded to 2 places with AwayFromZero, so 0.125 becomes 0.13 rather than
@@ -265,7 +265,7 @@ namespace AsBer.Helpers
             // 100/104 is about 0.0385, which is then capped at the factor.
             double MischgutgewichtDB_kg = Math.Min(1 - (TonnageBK / TonnageIM), dblMaxVerguetungMehrverbrauch);
 
-            return (Verguetung, IMAbzug, BKAbzug, MischgutgewichtDB_kg, TonnageBK, Deckungsflaeche, TonnageIM, (TonnageM2, MaxToleranzBK, MaxToleranzIM));
+            return (Verguetung, IMAbzug, BKAbzug, MischgutgewichtDB_kg, TonnageBK, Deckungsflaeche, TonnageIM, TonnageM2, MaxToleranzBK, MaxToleranzIM);
         }
 
         /// <summary>

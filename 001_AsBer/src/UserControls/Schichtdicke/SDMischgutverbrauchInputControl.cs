@@ -107,7 +107,7 @@ namespace AsBer.UserControls.Schichtdicke
             if (VerdichtungsgradPresent)
             {
                 lblSollMischgutverbrauch.Text = string.Format("∑ E (S): {0:N2} t | {1:N2} m²", tplData.sumeSoll, tplData.sumeSollQM);
-                lblMaxMischgutverbrauch.Text = string.Format("Max. Mehrverbrauch ({0} %): {1:N2} t | {2:N2} m²", dblMaxVerguetungMehrverbrauch, tplData.mehrverbrauchQM, tplData.mehrverbrauchTonnen);
+                lblMaxMischgutverbrauch.Text = string.Format("Max. Mehrverbrauch ({0} %): {1:N2} t | {2:N2} m²", dblMaxVerguetungMehrverbrauch, tplData.mehrverbrauchTonnen, tplData.mehrverbrauchQM);
 
                 // A negative result counts as a deduction and is shown in red. Zero is shown as a
                 // payment.
