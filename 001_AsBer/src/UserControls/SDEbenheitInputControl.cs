@@ -32,7 +32,7 @@ namespace AsBer.UserControls
         /// Updates the limit texts and recalculates every existing row. Rows built later read the
         /// limits from these fields when they are created.
         /// </summary>
-        public MGA.HerkunftWerte HerkunftWerte
+        public AsBer.MGA.HerkunftWerte HerkunftWerte
         {
             set
             {
@@ -246,7 +246,7 @@ namespace AsBer.UserControls
                     // them up as negative amounts.
                     dblAbzug *= -1;
                     data.Abzug = dblAbzug;
-                    data.AbzugInfo = new MGA.LEAbzugInfoData
+                    data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData
                     {
                         Abzug = dblAbzug,
                         Abzugsfaktor = dblAbzugsFaktor,

@@ -54,7 +54,7 @@ namespace AsBer.UserControls
             }
         }
 
-        private List<Schichtdicke.SDAbzugData> lstData = new List<Schichtdicke.SDAbzugData>();
+        private List<AsBer.Schichtdicke.SDAbzugData> lstData = new List<AsBer.Schichtdicke.SDAbzugData>();
 
         public SDQualitaetsabzuegeControl()
         {
@@ -78,7 +78,7 @@ namespace AsBer.UserControls
                 RadLabel SD        = Utils.GetLabel("",    ContentAlignment.MiddleRight);
                 RadLabel AbzugMax  = Utils.GetLabel("",    ContentAlignment.MiddleRight);
                 RadLabel AbzugFinx = Utils.GetLabel("",    ContentAlignment.MiddleRight);
-                var sd = new Schichtdicke.SDAbzugData
+                var sd = new AsBer.Schichtdicke.SDAbzugData
                          {
                              Einheitspreis      = Einheitspreis,
                              BK                 = bk,

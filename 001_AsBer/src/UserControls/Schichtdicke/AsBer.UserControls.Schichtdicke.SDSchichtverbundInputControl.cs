@@ -50,7 +50,7 @@ namespace AsBer.UserControls.Schichtdicke
         /// <summary>
         /// Erstprüfung Values
         /// </summary>
-        public MGA.HerkunftWerte ErstpruefungValues
+        public AsBer.MGA.HerkunftWerte ErstpruefungValues
         {
             set
             {
@@ -245,7 +245,7 @@ namespace AsBer.UserControls.Schichtdicke
 
                 data.BK.AbzugSchichtverbund = abzug;
 
-                data.AbzugInfo = new MGA.LEAbzugInfoData()
+                data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData()
                 {
                     Abzug = abzug,
                     Abzugsfaktor = dblAbzugsFaktor,

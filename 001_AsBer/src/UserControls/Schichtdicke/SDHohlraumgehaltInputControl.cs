@@ -5,13 +5,11 @@ using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
 using AsBer.Helpers;
-using AsBer.Helpers.Contracts;
 using AsBer.MGA;
 using AsBer.Schichtdicke;
 using AsBerData;
 using AsBerData.Models;
 using AsBerUserData;
-using AsBerUserData.UserSettings.Mga;
 using ZenmeVia;
 using ZenmeVia.Helpers;
 
@@ -238,7 +236,7 @@ namespace AsBer.UserControls.Schichtdicke
                 abzug *= -1; // immer negativ anzeigen
 
                 data.BK.AbzugHohlraumgehalt = (double?)abzug;
-                data.AbzugInfo = new MGA.LEAbzugInfoData
+                data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData
                 {
                     Abzug = abzug,
                     Abzugsfaktor = dblAbzugsFaktor,

@@ -67,12 +67,12 @@ namespace AsBer.UserControls.Schichtdicke
             this.tlpMain.Controls.Add(this.lblHeader, 0, 0);
             this.tlpMain.Controls.Add(this.lblMaxMischgutverbrauch, 0, 3);
             this.tlpMain.Controls.Add(this.lblSummeAbzuege, 0, 4);
-            this.tlpMain.Controls.Add(this.lblIST, 0, 6);
-            this.tlpMain.Controls.Add(this.lblSOLL, 1, 6);
+            this.tlpMain.Controls.Add(this.lblIST, 1, 6);
+            this.tlpMain.Controls.Add(this.lblSOLL, 2, 6);
             this.tlpMain.Controls.Add(this.lblSollMischgutverbrauch, 0, 1);
             this.tlpMain.Controls.Add(this.lblIstMischgutverbrauch, 0, 2);
             this.tlpMain.Controls.Add(this.lblSummeAbzuegeEuro, 0, 5);
-            this.tlpMain.Controls.Add(this.radLabel7, 2, 6);
+            this.tlpMain.Controls.Add(this.radLabel7, 3, 6);
             this.tlpMain.Dock = System.Windows.Forms.DockStyle.Fill;
             this.tlpMain.Location = new System.Drawing.Point(0, 0);
             this.tlpMain.Margin = new System.Windows.Forms.Padding(0);

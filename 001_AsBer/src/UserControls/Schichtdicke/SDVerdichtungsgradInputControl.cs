@@ -40,7 +40,7 @@ namespace AsBer.UserControls.Schichtdicke
             InitializeComponent();
         }
 
-        public MGA.HerkunftWerte ErstpruefungValues
+        public AsBer.MGA.HerkunftWerte ErstpruefungValues
         {
             set
             {
@@ -164,7 +164,7 @@ namespace AsBer.UserControls.Schichtdicke
                 abz *= -1;
                 data.BK.AbzugVerdichtungsgrad = abz;
 
-                data.AbzugInfo = new MGA.LEAbzugInfoData()
+                data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData()
                 {
                     Abzug = abz,
                     Abzugsfaktor = dblAbzugsFaktor,
