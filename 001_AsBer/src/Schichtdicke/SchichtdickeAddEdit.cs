@@ -223,6 +223,20 @@ namespace AsBer.Schichtdicke
             mischgutmehrverbrauchControl.LoadData(sm.MischgutMehrverbrauch);
             mischgutmehrverbrauchControl.HerkunftWerteChanged += MischgutmehrverbrauchControl_HerkunftWerteChanged;
 
+            // By default the bond title pairs this layer with the existing base ("Bestand"). If a
+            // layer numbered one higher exists, its name is used instead.
+            string schutzschichtTitel = sm.SchichtName + " - Bestand";
+
+            var aufSchicht = bauProjekt.Schichten.SingleOrDefault(x => x.Nummer == sm.Nummer + 1);
+            if (aufSchicht != null)
+            {
+                schutzschichtTitel = sm.SchichtName + " - " + aufSchicht.SchichtName;
+            }
+
+            // SD2 is loaded before bond and voids may be disabled below, so LoadData cannot
+            // re-enable them.
+            sdControl2.LoadData(sm, isDeckschicht, schutzschichtTitel);
+
             //Schichtverbund
             var asschub = asberDB.AnforderungSchubfestigkeit.SingleOrDefault(x => x.FidSchichtMischguttyp == sm.MischgutTypID && x.FidStrassentyp == bauProjekt.StrassentypID && x.FidBitumenart == sm.VorspritzmittelBitumenArtID);
             var abzugSchub = asberDB.AbzugSchubfestigkeit.SingleOrDefault(x => x.FidSchichtMischguttyp == sm.MischgutTypID && x.FidStrassentyp == bauProjekt.StrassentypID && x.FidBitumenart == sm.VorspritzmittelBitumenArtID);
@@ -299,18 +313,6 @@ namespace AsBer.Schichtdicke
             sdControl1.LoadData(sm);
 
             sdCustomQualiteatsabzugControl.LoadData(sm);
-
-            // By default the bond title pairs this layer with the existing base ("Bestand"). If a
-            // layer numbered one higher exists, its name is used instead.
-            string schutzschichtTitel = sm.SchichtName + " - Bestand";
-
-            var aufSchicht = bauProjekt.Schichten.SingleOrDefault(x => x.Nummer == sm.Nummer + 1);
-            if (aufSchicht != null)
-            {
-                schutzschichtTitel = sm.SchichtName + " - " + aufSchicht.SchichtName;
-            }
-
-            sdControl2.LoadData(sm, isDeckschicht, schutzschichtTitel);
 
             // Both SD1 and SD2 share one handler, so a change in either recalculates the SD2 sums
             // and the SD1 mix consumption.
