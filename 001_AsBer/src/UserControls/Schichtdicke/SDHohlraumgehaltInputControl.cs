@@ -5,13 +5,11 @@ using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
 using AsBer.Helpers;
-using AsBer.Helpers.Contracts;
 using AsBer.MGA;
 using AsBer.Schichtdicke;
 using AsBerData;
 using AsBerData.Models;
 using AsBerUserData;
-using AsBerUserData.UserSettings.Mga;
 using ZenmeVia;
 using ZenmeVia.Helpers;
 
