@@ -1,0 +1,274 @@
+using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using System.Windows.Forms;
+using AsBer.MGA;
+using AsBer.Qualitaetsabzuege;
+using AsBerData.Models;
+using Telerik.WinControls.UI;
+using Xunit;
+
+namespace AsBer.Tests
+{
+    /// <summary>
+    /// "Mischgutuntersuchung", "Qualitätsabzüge" and "Zuordnung Typprüfungen" as the main window
+    /// opens them, on a layer of the seed's mix type 1 (A2, PmB 45/80-65, G1) on road type 1:
+    /// 1000 m² at € 10/m², one type test with two analyses of 500 m², two cores of 500 m².
+    /// </summary>
+    public class MgaTests
+    {
+        private static SchichtModel Layer()
+        {
+            var sm = new SchichtModel(1)
+            {
+                MischgutTypID = 1, Groesstkorn = 8, BindemittelSorteID = 3, GesteinsklasseID = 1, VorspritzmittelBitumenArtID = -1,
+                Solldicke = 4, Flaeche = 1000, Einheitspreis = 10, AnteilKA = 5,
+                LeistungsErklaerungAnzahl = 1, BohrkernAnzahl = 2, MischgutCalculationOK = false
+            };
+            // The type test's values, each analysis inside every band.
+            var le = new LeistungserklaerungModel(sm) { Nummer = 1, AnzahlMGA = 2 };
+            le.BindemittelgehaltCustomSollwert.ErstpruefungVon = le.BindemittelgehaltCustomSollwert.ErstpruefungBis = 5;
+            le.Siebdurchgang0063CustomSollwert.ErstpruefungVon = le.Siebdurchgang0063CustomSollwert.ErstpruefungBis = 6;
+            le.Siebdurchgang2CustomSollwert.ErstpruefungVon = le.Siebdurchgang2CustomSollwert.ErstpruefungBis = 40;
+            le.SiebdurchgangGrobsiebCustomSollwert.ErstpruefungVon = le.SiebdurchgangGrobsiebCustomSollwert.ErstpruefungBis = 90;
+            le.SpurbildungCustomSollwert.ErstpruefungVon = 5;
+            le.PSVCustomSollwert.ErstpruefungVon = 50;
+            le.LstMischgutanalysen = Enumerable.Range(1, 2).Select(i => new LeistungserklaerungMGAModel
+            {
+                LeistungserklaerungNummer = 1, Nummer = i, Prueflosflaeche = 500, Bindemittelgehalt = 5, Siebdurchgang0063 = 6,
+                Siebdurchgang2 = 40, SiebdurchgangGrobsieb = 90, Spurbildung = 5, PSV = 50, Kalkhydrat = 5
+            }).ToList();
+            sm.LstLeistungserklaerungen = new List<LeistungserklaerungModel> { le };
+            sm.LstBohrkerne = le.LstMischgutanalysen.Select(x => new BohrkernModel
+            {
+                Nummer = x.Nummer, Bezeichnung = x.Nummer.ToString(), Prueflosflaeche = 500,
+                LstAuswahlMischgutanalysen = new List<LeistungserklaerungMGAModel> { x }
+            }).ToList();
+            return sm;
+        }
+
+        /// <summary>
+        /// The main window with a project file holding the layer, its first layer selected.
+        /// </summary>
+        private static MainForm Open(SchichtModel sm)
+        {
+            var bm = new BauprojektModel { StrassentypID = 1, BnlwID = 1, Schichten = new List<SchichtModel> { sm } };
+            string file = Path.Combine(Path.GetTempPath(), "MgaTests.fsvaab");
+            using (var f = File.Create(file))
+                ProtoBuf.Serializer.Serialize(f, bm);
+            return Ui.StartMainForm(file);
+        }
+
+        private static SchichtModel Model(MainForm main)
+        {
+            return ((AsBer.UserControls.SchichtOverviewControl)Ui.Field(main, "schichtOverview")).SelectedSchichtControl.Model;
+        }
+
+        /// <summary>
+        /// The rows of one property column of the dialog's first part (LE1Control).
+        /// </summary>
+        private static List<LEInputData> Rows(Form mgaAddEdit, string column)
+        {
+            return (List<LEInputData>)Ui.Field(Ui.Field(Ui.Field(mgaAddEdit, "leControl1"), column), "lstData");
+        }
+
+        private static void SetRaumdichte(Form mgaAddEdit, params decimal[] values)
+        {
+            var lst = (List<LERaumdichteData>)Ui.Field(Ui.Field(mgaAddEdit, "leControl1"), "lstRaumdichte");
+            for (int i = 0; i < values.Length; i++)
+                lst[i].SpinEditorRaumdichte.Value = values[i];
+        }
+
+        private static void Ok(Form f)
+        {
+            Ui.Click((Control)Ui.Field(f, "btnOK"));
+        }
+
+        [Fact]
+        public void Mischgutuntersuchung_DeductsByTheRulesCapsEachAnalysisAndReturnsTheLayer()
+        {
+            MainForm main = Open(Layer());
+            try
+            {
+                var seen = Ui.Run(() => Ui.Call(main, "btnSchichtMischgutuntersuchung_Click"), f =>
+                {
+                    // Binder content against 5.0 %: ±0.3 without deduction, then 3/6/10 % of
+                    // 500 m² × € 10 per 0.1, beyond ±0.6 no acceptance.
+                    LEInputData binder = Rows(f, "bindemittelControl")[0];
+                    binder.SpinEditorIstWert.Value = 5.3m;
+                    Assert.Equal(0d, binder.MGA.AbzugBindemittelgehalt);
+                    binder.SpinEditorIstWert.Value = 5.5m;
+                    Assert.Equal(-300, binder.MGA.AbzugBindemittelgehalt.Value, 6);
+                    binder.SpinEditorIstWert.Value = 5.7m;
+                    Assert.Null(binder.MGA.AbzugBindemittelgehalt);
+                    Assert.True(binder.MGA.KeineUebernahmeBindemittelgehalt);
+                    Assert.Contains("k.Ü.!", binder.LblAbzug.Text);
+                    binder.SpinEditorIstWert.Value = 5.6m;
+                    Assert.Equal(-500, binder.MGA.AbzugBindemittelgehalt.Value, 6);
+
+                    // Passing 0,063 mm 9.0 against 6.0 ± 1.5: 1.5² × 500 m² × € 10 × 0.01.
+                    LEInputData fines = Rows(f, "durchgang0063Control")[1];
+                    fines.SpinEditorIstWert.Value = 9m;
+                    Assert.Equal(-112.5, fines.MGA.AbzugSiebdurchgang0063.Value, 6);
+                    // Coarse sieve 84 against 90 ± 5: 1² × 500 × 10 × 0.001 = 5 is below the
+                    // minimum of 1 % of 500 × 10.
+                    LEInputData coarse = Rows(f, "durchgangGrobsiebControl")[1];
+                    coarse.SpinEditorIstWert.Value = 84m;
+                    Assert.Equal(-50, coarse.MGA.AbzugSiebdurchgangGrobsieb.Value, 6);
+
+                    // The contract's cap of 5 % instead of the RVS 15 % limits analysis 1 to
+                    // 5 % of 500 m² × € 10; analysis 2 stays below it.
+                    ((RadSpinEditor)Ui.Field(Ui.Field(f, "deckelungAbzugControl"), "seAbzug")).Value = 5;
+                    var caps = (List<LEAbzugData>)Ui.Field(Ui.Field(Ui.Field(f, "leControl2"), "leQualitaetsabzuegeControl"), "lstData");
+                    Assert.Equal(-250, caps[0].Abzug, 6);
+                    Assert.Equal(-162.5, caps[1].Abzug, 6);
+
+                    SetRaumdichte(f, 2400, 2400);
+                    Ok(f);
+                });
+
+                Assert.Single(seen);
+                SchichtModel sm = Model(main);
+                LeistungserklaerungModel le = sm.LstLeistungserklaerungen.Single();
+                Assert.True(sm.MischgutCalculationOK);
+                Assert.Equal(5, le.MaxMischgutAbzug);
+                Assert.Equal(5.6, le.LstMischgutanalysen[0].Bindemittelgehalt.Value, 6);
+                Assert.Equal(-500, le.LstMischgutanalysen[0].AbzugBindemittelgehalt.Value, 6);
+                // The cores point at the returned analyses, so their mean density is the new one.
+                Assert.All(sm.LstBohrkerne, bk => Assert.Equal(2400, bk.MWMGARaumdichte));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void Mischgutuntersuchung_RefusesABulkDensityBelow1000()
+        {
+            MainForm main = Open(Layer());
+            try
+            {
+                List<string> refused = null;
+                Ui.Run(() => Ui.Call(main, "btnSchichtMischgutuntersuchung_Click"), f =>
+                {
+                    SetRaumdichte(f, 2400, 999);
+                    refused = Ui.Run(() => Ok(f), Ui.Press(DialogResult.OK));
+                    Assert.True(f.Visible);
+                    f.DialogResult = DialogResult.Cancel;
+                });
+
+                Assert.Contains("Raumdichte kleiner als 1.000 kg/m³", refused.Single());
+                Assert.False(Model(main).MischgutCalculationOK);
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void Qualitaetsabzuege_ShowsTheTotalsOfAFullyCalculatedLayerWithTheirCaps()
+        {
+            SchichtModel sm = Layer();
+            sm.MischgutCalculationOK = sm.SchichtCalculationOK = true;
+            // Mix deductions -500 and -112.5 stay under the cap of 15 % of the type test's
+            // 1000 m² × € 10.
+            sm.LstLeistungserklaerungen[0].LstMischgutanalysen[0].AbzugBindemittelgehalt = -500;
+            sm.LstLeistungserklaerungen[0].LstMischgutanalysen[1].AbzugSiebdurchgang0063 = -112.5;
+            // Core 1's -900 is capped at 15 % of its 500 m² × € 10, core 2 keeps its -100.
+            sm.LstBohrkerne[0].AbzugSchichtdicke = -400;
+            sm.LstBohrkerne[0].AbzugVerdichtungsgrad = -500;
+            sm.LstBohrkerne[1].AbzugHohlraumgehalt = -100;
+            // Consumption: 1030 m² covered against 1000 m², 30 m² paid at € 10.
+            foreach (BohrkernModel bk in sm.LstBohrkerne)
+            {
+                bk.MischgutverbrauchE_S = 100;
+                bk.MischgutverbrauchE_I = 103;
+                bk.MischgutverbrauchM2 = 15;
+            }
+            sm.LstEbenheit.Add(new EbenheitModel { Nummer = 1, AbzugEbenheit = -50 });
+            MainForm main = Open(sm);
+            try
+            {
+                var seen = Ui.Run(() => Ui.Call(main, "btnSchichtZusammenfassungQualitaetsabzuege_Click"), f =>
+                {
+                    var gesamt = (QAGesamtControl)Ui.Field(f, "qaGesamtControl");
+                    Assert.Equal(new[] { -850, -612.5, -1462.5, -2000, -1462.5 },
+                        new[] { gesamt.AbzugAsphalt, gesamt.AbzugMischgut, gesamt.AbzugGesamt, gesamt.AbzugMax, gesamt.AbzugAnrechenbar });
+                    Assert.Equal((-612.5).ToString("C2"), ((RadLabel)Ui.Field(Ui.Field(f, "qaLEControl"), "lblGesamtAbzugAbrechenbar")).Text);
+                    Assert.Equal((-850.0).ToString("C2"), ((RadLabel)Ui.Field(Ui.Field(f, "qaSchichtDatenControl"), "lblGesamtAbzugAbrechenbar")).Text);
+                    Assert.Equal(-50, ((QAEbenheitControl)Ui.Field(f, "qaEbenheitControl")).AbzugAnrechenbar);
+                    Assert.Equal(300, ((QAMischgutverbrauchControl)Ui.Field(f, "qaMischgutverbrauchControl")).MischgutverbrauchAnrechenbar, 6);
+                    Assert.False(((Control)Ui.Field(f, "qaCustomAbzuegeControl")).Visible);
+
+                    // The contract's project cap of 10 % of 1000 m² × € 10 limits the total.
+                    ((RadSpinEditor)Ui.Field(Ui.Field(f, "anforderungControl"), "seAbzug")).Value = 10;
+                    Assert.Equal(-1000, gesamt.AbzugAnrechenbar);
+                    Ok(f);
+                });
+
+                Assert.Single(seen);
+                var bm = (BauprojektModel)Ui.Call(Ui.Field(main, "generalData"), "get_ModelData");
+                Assert.Equal(10, bm.MaxGesamtAbzug);
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void ZuordnungTyppruefungen_DividesTheAreaAssignsTheAnalysesAndSplitsACore()
+        {
+            SchichtModel sm = Layer();
+            sm.LstLeistungserklaerungen = null;
+            sm.LstBohrkerne = null;
+            sm.LEZuordnungOK = false;
+            MainForm main = Open(sm);
+            try
+            {
+                List<string> refused = null;
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    // Two analyses for type test 1, sharing the layer's area.
+                    ((RadDropDownList)Ui.Field(f, "ddlProbenCount")).SelectedIndex = 1;
+                    object mgaControl = Ui.Field(f, "mgaControl");
+                    Ui.Call(mgaControl, "btnPrueflosflaeche_Click");
+                    Assert.True((bool)Ui.Call(mgaControl, "FlaecheOK"));
+
+                    // Cores whose areas do not add up to the layer's are refused.
+                    var bohrkerne = (Control)Ui.Field(f, "bohrkernControl");
+                    var rows = (TableLayoutPanel)Ui.Field(bohrkerne, "tlpData");
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 0)).Value = 400;
+                    Ui.Call(bohrkerne, "btnSelectAllMGA_Click");
+                    refused = Ui.Run(() => Ok(f), Ui.Press(DialogResult.OK));
+
+                    // "Eingrenzung" splits core 1 into 1 and 1A, 200 m² each.
+                    Ui.Run(() => Ui.Click(rows.GetControlFromPosition(3, 0)), e =>
+                    {
+                        ((RadSpinEditor)Ui.Field(e, "seAnzahl")).Value = 1;
+                        Ui.Call(e, "BtnAddBK_Click");
+                        Ok(e);
+                    });
+                    Assert.Equal(3, rows.RowCount);
+                    Ui.Call(bohrkerne, "btnPrueflosflaeche_Click");
+                    Ui.Call(bohrkerne, "btnSelectAllMGA_Click");
+                    Ok(f);
+                });
+
+                Assert.Contains("Summe der Prüflosflächen der Bohrkerne", refused.Single());
+                SchichtModel result = Model(main);
+                Assert.True(result.LEZuordnungOK);
+                Assert.Equal(new float[] { 500, 500 }, result.LstLeistungserklaerungen.Single().LstMischgutanalysen.Select(x => x.Prueflosflaeche));
+                Assert.Equal(new[] { "1", "1A", "2" }, result.LstBohrkerne.Select(x => x.Bezeichnung).OrderBy(x => x));
+                Assert.Equal(3, result.BohrkernAnzahl);
+                Assert.All(result.LstBohrkerne, bk => Assert.Equal(new[] { 1, 2 }, bk.LstAuswahlMischgutanalysen.Select(x => x.Nummer)));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+    }
+}
