@@ -171,7 +171,7 @@ namespace AsBer
                         {
                             // The terms and the help are shown as PDFs inside the application
                             // rather than opened as a web link.
-                            using (PDFForm frm = new PDFForm("AGB_20170501.pdf", "Allgemeine Geschäftsbedingungen"))
+                            using (PDFForm frm = new PDFForm("AGB_20170501.pdf", " - Allgemeine Geschäftsbedingungen"))
                             {
                                 frm.StartPosition = FormStartPosition.CenterParent;
                                 frm.ShowDialog(this);
