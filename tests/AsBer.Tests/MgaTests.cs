@@ -52,11 +52,17 @@ namespace AsBer.Tests
         /// </summary>
         private static MainForm Open(SchichtModel sm)
         {
-            var bm = new BauprojektModel { StrassentypID = 1, BnlwID = 1, Schichten = new List<SchichtModel> { sm } };
+            var bm = new BauprojektModel
+            {
+                Erstelldatum = System.DateTime.Today, Stichtag = System.DateTime.Today, StrassentypID = 1, BnlwID = 1,
+                Schichten = new List<SchichtModel> { sm }
+            };
             string file = Path.Combine(Path.GetTempPath(), "MgaTests.fsvaab");
             using (var f = File.Create(file))
                 ProtoBuf.Serializer.Serialize(f, bm);
-            return Ui.StartMainForm(file);
+            MainForm main = null;
+            Assert.Empty(Ui.Run(() => main = Ui.StartMainForm(file)));
+            return main;
         }
 
         private static SchichtModel Model(MainForm main)
