@@ -214,6 +214,7 @@ namespace AsBer.UserControls
             // dtpErstelldatum
             // 
             this.dtpErstelldatum.Dock = System.Windows.Forms.DockStyle.Fill;
+            this.dtpErstelldatum.Format = System.Windows.Forms.DateTimePickerFormat.Short;
             this.dtpErstelldatum.Name = "dtpErstelldatum";
             this.dtpErstelldatum.TabIndex = 5;
             // 
@@ -259,6 +260,7 @@ namespace AsBer.UserControls
             // dtpStichtag
             // 
             this.dtpStichtag.Dock = System.Windows.Forms.DockStyle.Fill;
+            this.dtpStichtag.Format = System.Windows.Forms.DateTimePickerFormat.Short;
             this.dtpStichtag.Name = "dtpStichtag";
             this.dtpStichtag.TabIndex = 19;
             // 
