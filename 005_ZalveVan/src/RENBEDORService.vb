@@ -82,9 +82,9 @@ Public Class RENBEDORService
         ' The base constructor sets the protocol defaults, among them a request timeout of 100
         ' seconds, before the address is assigned.
         MyBase.New
-        ' Default service address. Url is read when each request is created, so a caller may
+        ' Service address (setting). Url is read when each request is created, so a caller may
         ' change it after construction and the change applies to later calls only.
-        Me.Url = "http://license.example/Service3/Service3.asmx"
+        Me.Url = My.Settings.RENBEDORServiceUrl
     End Sub
     
     '''<remarks/>
