@@ -393,8 +393,8 @@ namespace AsBer
 
                 generalData.ModelData = m;
 
-                // A file without layers leaves any existing schichtOverview as it is. Only the
-                // buttons are reset, in the else branch.
+                // A file without layers clears the layers of the previous project, in the else
+                // branch.
                 if (m.Schichten != null && m.Schichten.Count > 0)
                 {
                     // The overview control may not exist yet if the "Schichten" tab was never
@@ -424,6 +424,7 @@ namespace AsBer
                 }
                 else
                 {
+                    schichtOverview?.ClearSchichtData();
                     btnSchichtAdd.Enabled = true;
                     btnSchichtDelete.Enabled = false;
                 }
@@ -443,6 +444,8 @@ namespace AsBer
             {
                 schichtOverview.ClearSchichtData();
             }
+            btnSchichtAdd.Enabled = true;
+            btnSchichtDelete.Enabled = false;
 
             ribbonTabAllgemein.IsSelected = true;
         }

@@ -24,6 +24,17 @@ namespace AsBer.Tests
 
         private static object Value(MainForm form, string name) => Ui.Find<RadDropDownList>(GeneralData(form), name).SelectedValue;
 
+        private static SchichtOverviewControl Layers(MainForm form) => (SchichtOverviewControl)Ui.Field(form, "schichtOverview");
+
+        private static void AddLayers(MainForm form, int count)
+        {
+            ((RibbonTab)Ui.Field(form, "ribbonTabSchichten")).IsSelected = true;
+            for (int i = 0; i < count; i++)
+                Ui.Call(form, "btnStartSchichtenAdd_Click");
+        }
+
+        private static bool Enabled(MainForm form, string button) => ((RadButtonElement)Ui.Field(form, button)).Enabled;
+
         private static string TempProjectFile() => Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".fsvaab");
 
         [Fact]
@@ -70,11 +81,13 @@ namespace AsBer.Tests
 
                 Ui.Type(Ui.Find<Control>(GeneralData(form), "tbStrasse"), "geändert");
                 Ui.Find<RadDropDownList>(GeneralData(form), "ddlBNLW").SelectedValue = 1L;
+                AddLayers(form, 1);
                 var seen = Ui.Run(() => Ui.Call(form, "BtnOpen_Click"), Ui.Press(DialogResult.No), Ui.FileName(file));
 
                 Assert.Contains("Wollen Sie die Änderungen der aktuellen Datei speichern?", seen[0]);
                 Assert.Equal("A 9 Pyhrnautobahn", Text(form, "tbStrasse"));
                 Assert.Equal((object)2L, Value(form, "ddlBNLW"));
+                Assert.Empty(Layers(form).SchichtModels);
             }
             finally
             {
@@ -92,12 +105,16 @@ namespace AsBer.Tests
                 Ui.Type(Ui.Find<Control>(GeneralData(form), "tbStrasse"), "L 201");
                 Ui.Find<RadDropDownList>(GeneralData(form), "ddlStrassentyp").SelectedValue = 2L;
                 form.CurrentFileName = TempProjectFile();
+                AddLayers(form, 5);
+                Assert.False(Enabled(form, "btnSchichtAdd"));
 
                 Ui.Run(() => Ui.Call(form, "BtnNew_Click"), Ui.Press(DialogResult.No));
 
                 Assert.Null(form.CurrentFileName);
                 Assert.Equal("", Text(form, "tbStrasse"));
                 Assert.Equal((object)1L, Value(form, "ddlStrassentyp"));
+                Assert.Empty(Layers(form).SchichtModels);
+                Assert.Equal((true, false), (Enabled(form, "btnSchichtAdd"), Enabled(form, "btnSchichtDelete")));
             }
             finally
             {
