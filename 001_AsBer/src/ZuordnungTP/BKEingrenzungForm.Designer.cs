@@ -187,6 +187,11 @@ namespace AsBer.ZuordnungTP
             // 
             this.seAnzahl.Anchor = System.Windows.Forms.AnchorStyles.Left;
             this.seAnzahl.Location = new System.Drawing.Point(147, 30);
+            this.seAnzahl.Maximum = new decimal(new int[] {
+            26,
+            0,
+            0,
+            0});
             this.seAnzahl.Minimum = new decimal(new int[] {
             1,
             0,
