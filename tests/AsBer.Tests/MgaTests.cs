@@ -105,6 +105,10 @@ namespace AsBer.Tests
                     Assert.Equal(0d, binder.MGA.AbzugBindemittelgehalt);
                     binder.SpinEditorIstWert.Value = 5.5m;
                     Assert.Equal(-300, binder.MGA.AbzugBindemittelgehalt.Value, 6);
+                    // A click on the deduction explains it.
+                    string info = Ui.Run(() => Ui.Click(binder.LblAbzug), Ui.Press(DialogResult.OK)).Single();
+                    Assert.Contains("Abzug = A × EP × F / 100", info);
+                    Assert.Contains((-300.0).ToString("C2"), info);
                     binder.SpinEditorIstWert.Value = 5.7m;
                     Assert.Null(binder.MGA.AbzugBindemittelgehalt);
                     Assert.True(binder.MGA.KeineUebernahmeBindemittelgehalt);
@@ -121,6 +125,7 @@ namespace AsBer.Tests
                     LEInputData coarse = Rows(f, "durchgangGrobsiebControl")[1];
                     coarse.SpinEditorIstWert.Value = 84m;
                     Assert.Equal(-50, coarse.MGA.AbzugSiebdurchgangGrobsieb.Value, 6);
+                    Assert.Contains("Abzug = max(round(Δ², 3) × A × EP × F; A × EP × M / 100)", Ui.Run(() => Ui.Click(coarse.LblAbzug), Ui.Press(DialogResult.OK)).Single());
 
                     // The contract's cap of 5 % instead of the RVS 15 % limits analysis 1 to
                     // 5 % of 500 m² × € 10; analysis 2 stays below it.

@@ -14,7 +14,7 @@ namespace AsBer.Helpers
 
         protected override void SetRows(LEAbzugInfoData info)
         {
-            AddRow("Prüflosfläche A", info.Prueflosflaeche.ToString("N2' m²'"));
+            AddRow("Prüflosfläche A", info.Prueflosflaeche.ToString("N2") + " m²");
             AddRow("Einheitspreis EP", info.Einheitspreis.ToString("C2"));
             AddRow("Abzug der Stufe F", info.Abzugsfaktor.ToString("0.##' %'"));
             AddRow("Berechnung", "Abzug = A × EP × F / 100");

@@ -91,8 +91,6 @@ namespace AsBer.Helpers
             // AbzugInfoForm
             // 
             this.AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
-            this.AutoSize = true;
-            this.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             this.ClientSize = new System.Drawing.Size(483, 240);
             this.Controls.Add(this.tlpMain);
             this.Controls.Add(this.pnlButton);

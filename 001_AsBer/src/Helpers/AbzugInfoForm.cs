@@ -16,9 +16,10 @@ namespace AsBer.Helpers
             InitializeComponent();
 
             Text = Utils.SoftwareNameShort;
-            lblHeader.Text = "Berechnung des Qualitätsabzugs: " + GetBezeichnung(info.Typ);
+            lblHeader.Text = "Qualitätsabzug " + GetBezeichnung(info.Typ);
             SetRows(info);
             AddRow("Qualitätsabzug", info.Abzug.ToString("C2")).Font = Utils.FontBold825;
+            ClientSize = new Size(ClientSize.Width, tlpMain.PreferredSize.Height + pnlButton.Height);
         }
 
         /// <summary>
@@ -28,7 +29,7 @@ namespace AsBer.Helpers
         protected virtual void SetRows(LEAbzugInfoData info)
         {
             bool ebenheit = info.Typ == AsphaltEigenschaftTyp.Ebenheit;
-            AddRow(ebenheit ? "Breite B" : "Prüflosfläche A", info.Prueflosflaeche.ToString(ebenheit ? "N2' m'" : "N2' m²'"));
+            AddRow(ebenheit ? "Breite B" : "Prüflosfläche A", info.Prueflosflaeche.ToString("N2") + (ebenheit ? " m" : " m²"));
             AddRow("Einheitspreis EP", info.Einheitspreis.ToString("C2"));
             AddRow("Abweichung Δ", info.Diff_P.ToString("0.###"));
             AddRow("Abzugsfaktor F", info.Abzugsfaktor.ToString("0.#####"));

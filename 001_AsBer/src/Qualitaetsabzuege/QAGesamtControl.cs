@@ -41,6 +41,7 @@ namespace AsBer.Qualitaetsabzuege
             lblAbzugGesamt = new RadLabel();
             lblAbzugMax = new RadLabel();
             lblAbzugAnrechenbar = new RadLabel();
+            pnlDummy1 = new System.Windows.Forms.Panel();
             tlpMain.SuspendLayout();
             ((System.ComponentModel.ISupportInitialize)(lblHeader)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(radLabel1)).BeginInit();
@@ -60,12 +61,13 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.AutoSize = true;
             tlpMain.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             tlpMain.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Single;
-            tlpMain.ColumnCount = 5;
+            tlpMain.ColumnCount = 6;
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 194F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 194F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 194F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 194F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 194F));
+            tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100F));
             tlpMain.Controls.Add(lblHeader, 0, 0);
             tlpMain.Controls.Add(radLabel1, 0, 1);
             tlpMain.Controls.Add(radLabel2, 1, 1);
@@ -77,6 +79,7 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.Controls.Add(lblAbzugGesamt, 2, 2);
             tlpMain.Controls.Add(lblAbzugMax, 3, 2);
             tlpMain.Controls.Add(lblAbzugAnrechenbar, 4, 2);
+            tlpMain.Controls.Add(pnlDummy1, 5, 1);
             tlpMain.Dock = System.Windows.Forms.DockStyle.Fill;
             tlpMain.Location = new System.Drawing.Point(0, 0);
             tlpMain.Margin = new System.Windows.Forms.Padding(0);
@@ -85,21 +88,21 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25F));
             tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 35F));
             tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25F));
-            tlpMain.Size = new System.Drawing.Size(976, 89);
+            tlpMain.Size = new System.Drawing.Size(1077, 89);
             tlpMain.TabIndex = 1;
             // 
             // lblHeader
             // 
             lblHeader.AutoSize = false;
             lblHeader.BackColor = System.Drawing.Color.FromArgb(191, 4, 24);
-            tlpMain.SetColumnSpan(lblHeader, 5);
+            tlpMain.SetColumnSpan(lblHeader, 6);
             lblHeader.Dock = System.Windows.Forms.DockStyle.Fill;
             lblHeader.EnableTheming = false;
             lblHeader.Font = new System.Drawing.Font("Segoe UI", 9F, System.Drawing.FontStyle.Bold);
             lblHeader.ForeColor = System.Drawing.Color.White;
             lblHeader.Margin = new System.Windows.Forms.Padding(0);
             lblHeader.Name = "lblHeader";
-            lblHeader.Size = new System.Drawing.Size(974, 25);
+            lblHeader.Size = new System.Drawing.Size(1075, 25);
             lblHeader.TabIndex = 0;
             lblHeader.Text = "Zusammenstellung der Qualitätsabzüge";
             lblHeader.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -246,6 +249,16 @@ namespace AsBer.Qualitaetsabzuege
             lblAbzugAnrechenbar.Text = "€ 0,00";
             lblAbzugAnrechenbar.TextAlignment = System.Drawing.ContentAlignment.MiddleRight;
             // 
+            // pnlDummy1
+            // 
+            pnlDummy1.BackColor = System.Drawing.Color.White;
+            tlpMain.SetRowSpan(pnlDummy1, 2);
+            pnlDummy1.Dock = System.Windows.Forms.DockStyle.Fill;
+            pnlDummy1.Margin = new System.Windows.Forms.Padding(0);
+            pnlDummy1.Name = "pnlDummy1";
+            pnlDummy1.Size = new System.Drawing.Size(100, 61);
+            pnlDummy1.TabIndex = 11;
+            // 
             // QAGesamtControl
             // 
             AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
@@ -254,7 +267,7 @@ namespace AsBer.Qualitaetsabzuege
             AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             Controls.Add(tlpMain);
             Name = "QAGesamtControl";
-            Size = new System.Drawing.Size(976, 89);
+            Size = new System.Drawing.Size(1077, 89);
             tlpMain.ResumeLayout(false);
             ((System.ComponentModel.ISupportInitialize)(lblHeader)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(radLabel1)).EndInit();
@@ -372,6 +385,7 @@ namespace AsBer.Qualitaetsabzuege
         private RadLabel lblAbzugGesamt;
         private RadLabel lblAbzugMax;
         private RadLabel lblAbzugAnrechenbar;
+        private System.Windows.Forms.Panel pnlDummy1;
         #endregion
     }
 }

@@ -47,6 +47,7 @@ namespace AsBer.Qualitaetsabzuege
             radLabel11 = new RadLabel();
             radLabel12 = new RadLabel();
             pnlDummy1 = new System.Windows.Forms.Panel();
+            pnlDummy2 = new System.Windows.Forms.Panel();
             tlpMain.SuspendLayout();
             ((System.ComponentModel.ISupportInitialize)(lblHeader)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(radLabel13)).BeginInit();
@@ -70,7 +71,7 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.AutoSize = true;
             tlpMain.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             tlpMain.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Single;
-            tlpMain.ColumnCount = 12;
+            tlpMain.ColumnCount = 13;
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80F));
@@ -83,6 +84,7 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80F));
             tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80F));
+            tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100F));
             tlpMain.Controls.Add(lblHeader, 0, 0);
             tlpMain.Controls.Add(radLabel13, 0, 1);
             tlpMain.Controls.Add(lblGesamtAbzugAbrechenbar, 5, 1);
@@ -99,6 +101,7 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.Controls.Add(radLabel11, 10, 2);
             tlpMain.Controls.Add(radLabel12, 11, 2);
             tlpMain.Controls.Add(pnlDummy1, 7, 1);
+            tlpMain.Controls.Add(pnlDummy2, 12, 2);
             tlpMain.Dock = System.Windows.Forms.DockStyle.Fill;
             tlpMain.Location = new System.Drawing.Point(0, 0);
             tlpMain.Margin = new System.Windows.Forms.Padding(0);
@@ -107,21 +110,21 @@ namespace AsBer.Qualitaetsabzuege
             tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25F));
             tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25F));
             tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 35F));
-            tlpMain.Size = new System.Drawing.Size(963, 89);
+            tlpMain.Size = new System.Drawing.Size(1064, 89);
             tlpMain.TabIndex = 1;
             // 
             // lblHeader
             // 
             lblHeader.AutoSize = false;
             lblHeader.BackColor = System.Drawing.Color.FromArgb(191, 4, 24);
-            tlpMain.SetColumnSpan(lblHeader, 12);
+            tlpMain.SetColumnSpan(lblHeader, 13);
             lblHeader.Dock = System.Windows.Forms.DockStyle.Fill;
             lblHeader.EnableTheming = false;
             lblHeader.Font = new System.Drawing.Font("Segoe UI", 9F, System.Drawing.FontStyle.Bold);
             lblHeader.ForeColor = System.Drawing.Color.White;
             lblHeader.Margin = new System.Windows.Forms.Padding(0);
             lblHeader.Name = "lblHeader";
-            lblHeader.Size = new System.Drawing.Size(961, 25);
+            lblHeader.Size = new System.Drawing.Size(1062, 25);
             lblHeader.TabIndex = 0;
             lblHeader.Text = "Summe der mischgutbezogenen Qualitätsabzüge";
             lblHeader.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -330,12 +333,21 @@ namespace AsBer.Qualitaetsabzuege
             // pnlDummy1
             // 
             pnlDummy1.BackColor = System.Drawing.Color.White;
-            tlpMain.SetColumnSpan(pnlDummy1, 5);
+            tlpMain.SetColumnSpan(pnlDummy1, 6);
             pnlDummy1.Dock = System.Windows.Forms.DockStyle.Fill;
             pnlDummy1.Margin = new System.Windows.Forms.Padding(0);
             pnlDummy1.Name = "pnlDummy1";
-            pnlDummy1.Size = new System.Drawing.Size(399, 25);
+            pnlDummy1.Size = new System.Drawing.Size(500, 25);
             pnlDummy1.TabIndex = 11;
+            // 
+            // pnlDummy2
+            // 
+            pnlDummy2.BackColor = System.Drawing.Color.White;
+            pnlDummy2.Dock = System.Windows.Forms.DockStyle.Fill;
+            pnlDummy2.Margin = new System.Windows.Forms.Padding(0);
+            pnlDummy2.Name = "pnlDummy2";
+            pnlDummy2.Size = new System.Drawing.Size(100, 35);
+            pnlDummy2.TabIndex = 11;
             // 
             // QALEControl
             // 
@@ -345,7 +357,7 @@ namespace AsBer.Qualitaetsabzuege
             AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             Controls.Add(tlpMain);
             Name = "QALEControl";
-            Size = new System.Drawing.Size(963, 89);
+            Size = new System.Drawing.Size(1064, 89);
             tlpMain.ResumeLayout(false);
             ((System.ComponentModel.ISupportInitialize)(lblHeader)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(radLabel13)).EndInit();
@@ -445,6 +457,8 @@ namespace AsBer.Qualitaetsabzuege
             }
 
             lblGesamtAbzugAbrechenbar.Text = gesamt.ToString("C2");
+            // The filler spans from row 2 to the last row.
+            tlpMain.SetRowSpan(pnlDummy2, tlpMain.RowCount - 2);
         }
 
         #endregion
@@ -469,6 +483,7 @@ namespace AsBer.Qualitaetsabzuege
         private RadLabel radLabel11;
         private RadLabel radLabel12;
         private System.Windows.Forms.Panel pnlDummy1;
+        private System.Windows.Forms.Panel pnlDummy2;
         #endregion
     }
 }
