@@ -108,13 +108,13 @@ namespace AsBer.UserControls
             this.tlpMain.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             this.tlpMain.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Single;
             this.tlpMain.ColumnCount = 9;
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 142F));
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
-            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 185F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 85F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 85F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 85F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 85F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 85F));
+            this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 85F));
             this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 120F));
             this.tlpMain.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100F));
             this.tlpMain.Controls.Add(this.lblHeader, 0, 0);
@@ -170,7 +170,7 @@ namespace AsBer.UserControls
             this.tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle());
             this.tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle());
             this.tlpMain.RowStyles.Add(new System.Windows.Forms.RowStyle());
-            this.tlpMain.Size = new System.Drawing.Size(742, 171);
+            this.tlpMain.Size = new System.Drawing.Size(845, 171);
             this.tlpMain.TabIndex = 0;
             // 
             // lblHeader
@@ -185,7 +185,7 @@ namespace AsBer.UserControls
             this.lblHeader.Location = new System.Drawing.Point(1, 1);
             this.lblHeader.Margin = new System.Windows.Forms.Padding(0);
             this.lblHeader.Name = "lblHeader";
-            this.lblHeader.Size = new System.Drawing.Size(740, 22);
+            this.lblHeader.Size = new System.Drawing.Size(843, 22);
             this.lblHeader.TabIndex = 0;
             this.lblHeader.Text = "Schichtdicke";
             this.lblHeader.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -198,10 +198,10 @@ namespace AsBer.UserControls
             this.lblSollwertHeader.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblSollwertHeader.EnableTheming = false;
             this.lblSollwertHeader.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.lblSollwertHeader.Location = new System.Drawing.Point(144, 24);
+            this.lblSollwertHeader.Location = new System.Drawing.Point(187, 24);
             this.lblSollwertHeader.Margin = new System.Windows.Forms.Padding(0);
             this.lblSollwertHeader.Name = "lblSollwertHeader";
-            this.lblSollwertHeader.Size = new System.Drawing.Size(151, 20);
+            this.lblSollwertHeader.Size = new System.Drawing.Size(171, 20);
             this.lblSollwertHeader.TabIndex = 1;
             this.lblSollwertHeader.Text = "Sollwert";
             this.lblSollwertHeader.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -214,10 +214,10 @@ namespace AsBer.UserControls
             this.lblKeineUebernahmeHeader.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblKeineUebernahmeHeader.EnableTheming = false;
             this.lblKeineUebernahmeHeader.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.lblKeineUebernahmeHeader.Location = new System.Drawing.Point(296, 24);
+            this.lblKeineUebernahmeHeader.Location = new System.Drawing.Point(359, 24);
             this.lblKeineUebernahmeHeader.Margin = new System.Windows.Forms.Padding(0);
             this.lblKeineUebernahmeHeader.Name = "lblKeineUebernahmeHeader";
-            this.lblKeineUebernahmeHeader.Size = new System.Drawing.Size(151, 20);
+            this.lblKeineUebernahmeHeader.Size = new System.Drawing.Size(171, 20);
             this.lblKeineUebernahmeHeader.TabIndex = 2;
             this.lblKeineUebernahmeHeader.Text = "Keine Übernahme";
             this.lblKeineUebernahmeHeader.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -230,10 +230,10 @@ namespace AsBer.UserControls
             this.lblMaxVerguetungHeader.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblMaxVerguetungHeader.EnableTheming = false;
             this.lblMaxVerguetungHeader.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.lblMaxVerguetungHeader.Location = new System.Drawing.Point(448, 24);
+            this.lblMaxVerguetungHeader.Location = new System.Drawing.Point(531, 24);
             this.lblMaxVerguetungHeader.Margin = new System.Windows.Forms.Padding(0);
             this.lblMaxVerguetungHeader.Name = "lblMaxVerguetungHeader";
-            this.lblMaxVerguetungHeader.Size = new System.Drawing.Size(151, 20);
+            this.lblMaxVerguetungHeader.Size = new System.Drawing.Size(171, 20);
             this.lblMaxVerguetungHeader.TabIndex = 3;
             this.lblMaxVerguetungHeader.Text = "Max. Vergütung";
             this.lblMaxVerguetungHeader.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -245,7 +245,7 @@ namespace AsBer.UserControls
             this.radLabel4.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel4.EnableTheming = false;
             this.radLabel4.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel4.Location = new System.Drawing.Point(600, 24);
+            this.radLabel4.Location = new System.Drawing.Point(703, 24);
             this.radLabel4.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel4.Name = "radLabel4";
             this.tlpMain.SetRowSpan(this.radLabel4, 2);
@@ -258,7 +258,7 @@ namespace AsBer.UserControls
             // 
             this.pnlDummy.BackColor = System.Drawing.Color.White;
             this.pnlDummy.Dock = System.Windows.Forms.DockStyle.Fill;
-            this.pnlDummy.Location = new System.Drawing.Point(721, 24);
+            this.pnlDummy.Location = new System.Drawing.Point(824, 24);
             this.pnlDummy.Margin = new System.Windows.Forms.Padding(0);
             this.pnlDummy.Name = "pnlDummy";
             this.tlpMain.SetRowSpan(this.pnlDummy, 6);
@@ -272,10 +272,10 @@ namespace AsBer.UserControls
             this.radLabel7.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel7.EnableTheming = false;
             this.radLabel7.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel7.Location = new System.Drawing.Point(144, 45);
+            this.radLabel7.Location = new System.Drawing.Point(187, 45);
             this.radLabel7.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel7.Name = "radLabel7";
-            this.radLabel7.Size = new System.Drawing.Size(75, 20);
+            this.radLabel7.Size = new System.Drawing.Size(85, 20);
             this.radLabel7.TabIndex = 6;
             this.radLabel7.Text = "relativ [%]";
             this.radLabel7.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -287,10 +287,10 @@ namespace AsBer.UserControls
             this.radLabel8.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel8.EnableTheming = false;
             this.radLabel8.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel8.Location = new System.Drawing.Point(220, 45);
+            this.radLabel8.Location = new System.Drawing.Point(273, 45);
             this.radLabel8.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel8.Name = "radLabel8";
-            this.radLabel8.Size = new System.Drawing.Size(75, 20);
+            this.radLabel8.Size = new System.Drawing.Size(85, 20);
             this.radLabel8.TabIndex = 7;
             this.radLabel8.Text = "absolut [cm]";
             this.radLabel8.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -302,10 +302,10 @@ namespace AsBer.UserControls
             this.radLabel9.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel9.EnableTheming = false;
             this.radLabel9.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel9.Location = new System.Drawing.Point(296, 45);
+            this.radLabel9.Location = new System.Drawing.Point(359, 45);
             this.radLabel9.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel9.Name = "radLabel9";
-            this.radLabel9.Size = new System.Drawing.Size(75, 20);
+            this.radLabel9.Size = new System.Drawing.Size(85, 20);
             this.radLabel9.TabIndex = 8;
             this.radLabel9.Text = "relativ [%]";
             this.radLabel9.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -317,10 +317,10 @@ namespace AsBer.UserControls
             this.radLabel10.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel10.EnableTheming = false;
             this.radLabel10.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel10.Location = new System.Drawing.Point(372, 45);
+            this.radLabel10.Location = new System.Drawing.Point(445, 45);
             this.radLabel10.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel10.Name = "radLabel10";
-            this.radLabel10.Size = new System.Drawing.Size(75, 20);
+            this.radLabel10.Size = new System.Drawing.Size(85, 20);
             this.radLabel10.TabIndex = 9;
             this.radLabel10.Text = "absolut [cm]";
             this.radLabel10.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -332,10 +332,10 @@ namespace AsBer.UserControls
             this.radLabel11.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel11.EnableTheming = false;
             this.radLabel11.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel11.Location = new System.Drawing.Point(448, 45);
+            this.radLabel11.Location = new System.Drawing.Point(531, 45);
             this.radLabel11.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel11.Name = "radLabel11";
-            this.radLabel11.Size = new System.Drawing.Size(75, 20);
+            this.radLabel11.Size = new System.Drawing.Size(85, 20);
             this.radLabel11.TabIndex = 10;
             this.radLabel11.Text = "relativ [%]";
             this.radLabel11.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -347,10 +347,10 @@ namespace AsBer.UserControls
             this.radLabel12.Dock = System.Windows.Forms.DockStyle.Fill;
             this.radLabel12.EnableTheming = false;
             this.radLabel12.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.radLabel12.Location = new System.Drawing.Point(524, 45);
+            this.radLabel12.Location = new System.Drawing.Point(617, 45);
             this.radLabel12.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel12.Name = "radLabel12";
-            this.radLabel12.Size = new System.Drawing.Size(75, 20);
+            this.radLabel12.Size = new System.Drawing.Size(85, 20);
             this.radLabel12.TabIndex = 11;
             this.radLabel12.Text = "absolut [cm]";
             this.radLabel12.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -364,7 +364,7 @@ namespace AsBer.UserControls
             this.radLabel6.Location = new System.Drawing.Point(1, 66);
             this.radLabel6.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel6.Name = "radLabel6";
-            this.radLabel6.Size = new System.Drawing.Size(142, 20);
+            this.radLabel6.Size = new System.Drawing.Size(185, 20);
             this.radLabel6.TabIndex = 12;
             this.radLabel6.Text = "Anforderung gemäß RVS";
             this.radLabel6.TextAlignment = System.Drawing.ContentAlignment.MiddleLeft;
@@ -378,7 +378,7 @@ namespace AsBer.UserControls
             this.radLabel5.Location = new System.Drawing.Point(1, 87);
             this.radLabel5.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel5.Name = "radLabel5";
-            this.radLabel5.Size = new System.Drawing.Size(142, 27);
+            this.radLabel5.Size = new System.Drawing.Size(185, 27);
             this.radLabel5.TabIndex = 13;
             this.radLabel5.Text = "Werte gemäß Bauvertrag";
             this.radLabel5.TextAlignment = System.Drawing.ContentAlignment.MiddleLeft;
@@ -393,7 +393,7 @@ namespace AsBer.UserControls
             this.radLabel3.Location = new System.Drawing.Point(1, 115);
             this.radLabel3.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel3.Name = "radLabel3";
-            this.radLabel3.Size = new System.Drawing.Size(142, 27);
+            this.radLabel3.Size = new System.Drawing.Size(185, 27);
             this.radLabel3.TabIndex = 14;
             this.radLabel3.Text = "Maßgebliche Werte";
             this.radLabel3.TextAlignment = System.Drawing.ContentAlignment.MiddleLeft;
@@ -408,7 +408,7 @@ namespace AsBer.UserControls
             this.radLabel1.Location = new System.Drawing.Point(1, 143);
             this.radLabel1.Margin = new System.Windows.Forms.Padding(0);
             this.radLabel1.Name = "radLabel1";
-            this.radLabel1.Size = new System.Drawing.Size(142, 27);
+            this.radLabel1.Size = new System.Drawing.Size(185, 27);
             this.radLabel1.TabIndex = 15;
             this.radLabel1.Text = "Grenzwerte [cm]";
             this.radLabel1.TextAlignment = System.Drawing.ContentAlignment.MiddleLeft;
@@ -418,10 +418,10 @@ namespace AsBer.UserControls
             this.lblSollwertRVSRelativ.AutoSize = false;
             this.lblSollwertRVSRelativ.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblSollwertRVSRelativ.EnableTheming = false;
-            this.lblSollwertRVSRelativ.Location = new System.Drawing.Point(144, 66);
+            this.lblSollwertRVSRelativ.Location = new System.Drawing.Point(187, 66);
             this.lblSollwertRVSRelativ.Margin = new System.Windows.Forms.Padding(0);
             this.lblSollwertRVSRelativ.Name = "lblSollwertRVSRelativ";
-            this.lblSollwertRVSRelativ.Size = new System.Drawing.Size(75, 20);
+            this.lblSollwertRVSRelativ.Size = new System.Drawing.Size(85, 20);
             this.lblSollwertRVSRelativ.TabIndex = 16;
             this.lblSollwertRVSRelativ.Text = "0";
             this.lblSollwertRVSRelativ.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -431,10 +431,10 @@ namespace AsBer.UserControls
             this.lblSollwertRVSAbsolut.AutoSize = false;
             this.lblSollwertRVSAbsolut.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblSollwertRVSAbsolut.EnableTheming = false;
-            this.lblSollwertRVSAbsolut.Location = new System.Drawing.Point(220, 66);
+            this.lblSollwertRVSAbsolut.Location = new System.Drawing.Point(273, 66);
             this.lblSollwertRVSAbsolut.Margin = new System.Windows.Forms.Padding(0);
             this.lblSollwertRVSAbsolut.Name = "lblSollwertRVSAbsolut";
-            this.lblSollwertRVSAbsolut.Size = new System.Drawing.Size(75, 20);
+            this.lblSollwertRVSAbsolut.Size = new System.Drawing.Size(85, 20);
             this.lblSollwertRVSAbsolut.TabIndex = 17;
             this.lblSollwertRVSAbsolut.Text = "-";
             this.lblSollwertRVSAbsolut.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -444,10 +444,10 @@ namespace AsBer.UserControls
             this.lblKeineUebernahmeRVSRelativ.AutoSize = false;
             this.lblKeineUebernahmeRVSRelativ.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblKeineUebernahmeRVSRelativ.EnableTheming = false;
-            this.lblKeineUebernahmeRVSRelativ.Location = new System.Drawing.Point(296, 66);
+            this.lblKeineUebernahmeRVSRelativ.Location = new System.Drawing.Point(359, 66);
             this.lblKeineUebernahmeRVSRelativ.Margin = new System.Windows.Forms.Padding(0);
             this.lblKeineUebernahmeRVSRelativ.Name = "lblKeineUebernahmeRVSRelativ";
-            this.lblKeineUebernahmeRVSRelativ.Size = new System.Drawing.Size(75, 20);
+            this.lblKeineUebernahmeRVSRelativ.Size = new System.Drawing.Size(85, 20);
             this.lblKeineUebernahmeRVSRelativ.TabIndex = 18;
             this.lblKeineUebernahmeRVSRelativ.Text = "0";
             this.lblKeineUebernahmeRVSRelativ.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -457,10 +457,10 @@ namespace AsBer.UserControls
             this.lblKeineUebernahmeRVSAbsolut.AutoSize = false;
             this.lblKeineUebernahmeRVSAbsolut.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblKeineUebernahmeRVSAbsolut.EnableTheming = false;
-            this.lblKeineUebernahmeRVSAbsolut.Location = new System.Drawing.Point(372, 66);
+            this.lblKeineUebernahmeRVSAbsolut.Location = new System.Drawing.Point(445, 66);
             this.lblKeineUebernahmeRVSAbsolut.Margin = new System.Windows.Forms.Padding(0);
             this.lblKeineUebernahmeRVSAbsolut.Name = "lblKeineUebernahmeRVSAbsolut";
-            this.lblKeineUebernahmeRVSAbsolut.Size = new System.Drawing.Size(75, 20);
+            this.lblKeineUebernahmeRVSAbsolut.Size = new System.Drawing.Size(85, 20);
             this.lblKeineUebernahmeRVSAbsolut.TabIndex = 19;
             this.lblKeineUebernahmeRVSAbsolut.Text = "-";
             this.lblKeineUebernahmeRVSAbsolut.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -470,10 +470,10 @@ namespace AsBer.UserControls
             this.lblMaxVerguetungRVSRelativ.AutoSize = false;
             this.lblMaxVerguetungRVSRelativ.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblMaxVerguetungRVSRelativ.EnableTheming = false;
-            this.lblMaxVerguetungRVSRelativ.Location = new System.Drawing.Point(448, 66);
+            this.lblMaxVerguetungRVSRelativ.Location = new System.Drawing.Point(531, 66);
             this.lblMaxVerguetungRVSRelativ.Margin = new System.Windows.Forms.Padding(0);
             this.lblMaxVerguetungRVSRelativ.Name = "lblMaxVerguetungRVSRelativ";
-            this.lblMaxVerguetungRVSRelativ.Size = new System.Drawing.Size(75, 20);
+            this.lblMaxVerguetungRVSRelativ.Size = new System.Drawing.Size(85, 20);
             this.lblMaxVerguetungRVSRelativ.TabIndex = 20;
             this.lblMaxVerguetungRVSRelativ.Text = "0";
             this.lblMaxVerguetungRVSRelativ.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -483,10 +483,10 @@ namespace AsBer.UserControls
             this.lblMaxVerguetungRVSAbsolut.AutoSize = false;
             this.lblMaxVerguetungRVSAbsolut.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblMaxVerguetungRVSAbsolut.EnableTheming = false;
-            this.lblMaxVerguetungRVSAbsolut.Location = new System.Drawing.Point(524, 66);
+            this.lblMaxVerguetungRVSAbsolut.Location = new System.Drawing.Point(617, 66);
             this.lblMaxVerguetungRVSAbsolut.Margin = new System.Windows.Forms.Padding(0);
             this.lblMaxVerguetungRVSAbsolut.Name = "lblMaxVerguetungRVSAbsolut";
-            this.lblMaxVerguetungRVSAbsolut.Size = new System.Drawing.Size(75, 20);
+            this.lblMaxVerguetungRVSAbsolut.Size = new System.Drawing.Size(85, 20);
             this.lblMaxVerguetungRVSAbsolut.TabIndex = 21;
             this.lblMaxVerguetungRVSAbsolut.Text = "-";
             this.lblMaxVerguetungRVSAbsolut.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -496,7 +496,7 @@ namespace AsBer.UserControls
             this.lblAbzugsfaktorRVS.AutoSize = false;
             this.lblAbzugsfaktorRVS.Dock = System.Windows.Forms.DockStyle.Fill;
             this.lblAbzugsfaktorRVS.EnableTheming = false;
-            this.lblAbzugsfaktorRVS.Location = new System.Drawing.Point(600, 66);
+            this.lblAbzugsfaktorRVS.Location = new System.Drawing.Point(703, 66);
             this.lblAbzugsfaktorRVS.Margin = new System.Windows.Forms.Padding(0);
             this.lblAbzugsfaktorRVS.Name = "lblAbzugsfaktorRVS";
             this.lblAbzugsfaktorRVS.Size = new System.Drawing.Size(120, 20);
@@ -510,7 +510,7 @@ namespace AsBer.UserControls
             this.seSollwertRelativ.AutoSize = false;
             this.seSollwertRelativ.DecimalPlaces = 1;
             this.seSollwertRelativ.EnableNullValueInput = true;
-            this.seSollwertRelativ.Location = new System.Drawing.Point(150, 90);
+            this.seSollwertRelativ.Location = new System.Drawing.Point(198, 90);
             this.seSollwertRelativ.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -527,7 +527,7 @@ namespace AsBer.UserControls
             this.seSollwertAbsolut.AutoSize = false;
             this.seSollwertAbsolut.DecimalPlaces = 2;
             this.seSollwertAbsolut.EnableNullValueInput = true;
-            this.seSollwertAbsolut.Location = new System.Drawing.Point(226, 90);
+            this.seSollwertAbsolut.Location = new System.Drawing.Point(284, 90);
             this.seSollwertAbsolut.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -544,7 +544,7 @@ namespace AsBer.UserControls
             this.seKeineUebernahmeRelativ.AutoSize = false;
             this.seKeineUebernahmeRelativ.DecimalPlaces = 1;
             this.seKeineUebernahmeRelativ.EnableNullValueInput = true;
-            this.seKeineUebernahmeRelativ.Location = new System.Drawing.Point(302, 90);
+            this.seKeineUebernahmeRelativ.Location = new System.Drawing.Point(370, 90);
             this.seKeineUebernahmeRelativ.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -561,7 +561,7 @@ namespace AsBer.UserControls
             this.seKeineUebernahmeAbsolut.AutoSize = false;
             this.seKeineUebernahmeAbsolut.DecimalPlaces = 2;
             this.seKeineUebernahmeAbsolut.EnableNullValueInput = true;
-            this.seKeineUebernahmeAbsolut.Location = new System.Drawing.Point(378, 90);
+            this.seKeineUebernahmeAbsolut.Location = new System.Drawing.Point(456, 90);
             this.seKeineUebernahmeAbsolut.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -578,7 +578,7 @@ namespace AsBer.UserControls
             this.seMaxVerguetungRelativ.AutoSize = false;
             this.seMaxVerguetungRelativ.DecimalPlaces = 1;
             this.seMaxVerguetungRelativ.EnableNullValueInput = true;
-            this.seMaxVerguetungRelativ.Location = new System.Drawing.Point(454, 90);
+            this.seMaxVerguetungRelativ.Location = new System.Drawing.Point(542, 90);
             this.seMaxVerguetungRelativ.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -595,7 +595,7 @@ namespace AsBer.UserControls
             this.seMaxVerguetungAbsolut.AutoSize = false;
             this.seMaxVerguetungAbsolut.DecimalPlaces = 2;
             this.seMaxVerguetungAbsolut.EnableNullValueInput = true;
-            this.seMaxVerguetungAbsolut.Location = new System.Drawing.Point(530, 90);
+            this.seMaxVerguetungAbsolut.Location = new System.Drawing.Point(628, 90);
             this.seMaxVerguetungAbsolut.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -612,7 +612,7 @@ namespace AsBer.UserControls
             this.seAbzugsfaktor.AutoSize = false;
             this.seAbzugsfaktor.DecimalPlaces = 6;
             this.seAbzugsfaktor.EnableNullValueInput = true;
-            this.seAbzugsfaktor.Location = new System.Drawing.Point(628, 90);
+            this.seAbzugsfaktor.Location = new System.Drawing.Point(731, 90);
             this.seAbzugsfaktor.Maximum = new decimal(new int[] {
             1215752192,
             23,
@@ -630,10 +630,10 @@ namespace AsBer.UserControls
             this.lblSollwertRelativ.EnableTheming = false;
             this.lblSollwertRelativ.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblSollwertRelativ.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblSollwertRelativ.Location = new System.Drawing.Point(144, 115);
+            this.lblSollwertRelativ.Location = new System.Drawing.Point(187, 115);
             this.lblSollwertRelativ.Margin = new System.Windows.Forms.Padding(0);
             this.lblSollwertRelativ.Name = "lblSollwertRelativ";
-            this.lblSollwertRelativ.Size = new System.Drawing.Size(75, 27);
+            this.lblSollwertRelativ.Size = new System.Drawing.Size(85, 27);
             this.lblSollwertRelativ.TabIndex = 30;
             this.lblSollwertRelativ.Text = "0";
             this.lblSollwertRelativ.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -645,10 +645,10 @@ namespace AsBer.UserControls
             this.lblSollwertAbsolut.EnableTheming = false;
             this.lblSollwertAbsolut.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblSollwertAbsolut.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblSollwertAbsolut.Location = new System.Drawing.Point(220, 115);
+            this.lblSollwertAbsolut.Location = new System.Drawing.Point(273, 115);
             this.lblSollwertAbsolut.Margin = new System.Windows.Forms.Padding(0);
             this.lblSollwertAbsolut.Name = "lblSollwertAbsolut";
-            this.lblSollwertAbsolut.Size = new System.Drawing.Size(75, 27);
+            this.lblSollwertAbsolut.Size = new System.Drawing.Size(85, 27);
             this.lblSollwertAbsolut.TabIndex = 31;
             this.lblSollwertAbsolut.Text = "-";
             this.lblSollwertAbsolut.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -660,10 +660,10 @@ namespace AsBer.UserControls
             this.lblKeineUebernahmeRelativ.EnableTheming = false;
             this.lblKeineUebernahmeRelativ.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblKeineUebernahmeRelativ.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblKeineUebernahmeRelativ.Location = new System.Drawing.Point(296, 115);
+            this.lblKeineUebernahmeRelativ.Location = new System.Drawing.Point(359, 115);
             this.lblKeineUebernahmeRelativ.Margin = new System.Windows.Forms.Padding(0);
             this.lblKeineUebernahmeRelativ.Name = "lblKeineUebernahmeRelativ";
-            this.lblKeineUebernahmeRelativ.Size = new System.Drawing.Size(75, 27);
+            this.lblKeineUebernahmeRelativ.Size = new System.Drawing.Size(85, 27);
             this.lblKeineUebernahmeRelativ.TabIndex = 32;
             this.lblKeineUebernahmeRelativ.Text = "0";
             this.lblKeineUebernahmeRelativ.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -675,10 +675,10 @@ namespace AsBer.UserControls
             this.lblKeineUebernahmeAbsolut.EnableTheming = false;
             this.lblKeineUebernahmeAbsolut.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblKeineUebernahmeAbsolut.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblKeineUebernahmeAbsolut.Location = new System.Drawing.Point(372, 115);
+            this.lblKeineUebernahmeAbsolut.Location = new System.Drawing.Point(445, 115);
             this.lblKeineUebernahmeAbsolut.Margin = new System.Windows.Forms.Padding(0);
             this.lblKeineUebernahmeAbsolut.Name = "lblKeineUebernahmeAbsolut";
-            this.lblKeineUebernahmeAbsolut.Size = new System.Drawing.Size(75, 27);
+            this.lblKeineUebernahmeAbsolut.Size = new System.Drawing.Size(85, 27);
             this.lblKeineUebernahmeAbsolut.TabIndex = 33;
             this.lblKeineUebernahmeAbsolut.Text = "-";
             this.lblKeineUebernahmeAbsolut.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -690,10 +690,10 @@ namespace AsBer.UserControls
             this.lblMaxVerguetungRelativ.EnableTheming = false;
             this.lblMaxVerguetungRelativ.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblMaxVerguetungRelativ.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblMaxVerguetungRelativ.Location = new System.Drawing.Point(448, 115);
+            this.lblMaxVerguetungRelativ.Location = new System.Drawing.Point(531, 115);
             this.lblMaxVerguetungRelativ.Margin = new System.Windows.Forms.Padding(0);
             this.lblMaxVerguetungRelativ.Name = "lblMaxVerguetungRelativ";
-            this.lblMaxVerguetungRelativ.Size = new System.Drawing.Size(75, 27);
+            this.lblMaxVerguetungRelativ.Size = new System.Drawing.Size(85, 27);
             this.lblMaxVerguetungRelativ.TabIndex = 34;
             this.lblMaxVerguetungRelativ.Text = "0";
             this.lblMaxVerguetungRelativ.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -705,10 +705,10 @@ namespace AsBer.UserControls
             this.lblMaxVerguetungAbsolut.EnableTheming = false;
             this.lblMaxVerguetungAbsolut.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblMaxVerguetungAbsolut.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblMaxVerguetungAbsolut.Location = new System.Drawing.Point(524, 115);
+            this.lblMaxVerguetungAbsolut.Location = new System.Drawing.Point(617, 115);
             this.lblMaxVerguetungAbsolut.Margin = new System.Windows.Forms.Padding(0);
             this.lblMaxVerguetungAbsolut.Name = "lblMaxVerguetungAbsolut";
-            this.lblMaxVerguetungAbsolut.Size = new System.Drawing.Size(75, 27);
+            this.lblMaxVerguetungAbsolut.Size = new System.Drawing.Size(85, 27);
             this.lblMaxVerguetungAbsolut.TabIndex = 35;
             this.lblMaxVerguetungAbsolut.Text = "-";
             this.lblMaxVerguetungAbsolut.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -720,7 +720,7 @@ namespace AsBer.UserControls
             this.lblAbzugsfaktor.EnableTheming = false;
             this.lblAbzugsfaktor.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblAbzugsfaktor.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblAbzugsfaktor.Location = new System.Drawing.Point(600, 115);
+            this.lblAbzugsfaktor.Location = new System.Drawing.Point(703, 115);
             this.lblAbzugsfaktor.Margin = new System.Windows.Forms.Padding(0);
             this.lblAbzugsfaktor.Name = "lblAbzugsfaktor";
             this.lblAbzugsfaktor.Size = new System.Drawing.Size(120, 27);
@@ -736,10 +736,10 @@ namespace AsBer.UserControls
             this.lblSollwert.EnableTheming = false;
             this.lblSollwert.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblSollwert.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblSollwert.Location = new System.Drawing.Point(144, 143);
+            this.lblSollwert.Location = new System.Drawing.Point(187, 143);
             this.lblSollwert.Margin = new System.Windows.Forms.Padding(0);
             this.lblSollwert.Name = "lblSollwert";
-            this.lblSollwert.Size = new System.Drawing.Size(151, 27);
+            this.lblSollwert.Size = new System.Drawing.Size(171, 27);
             this.lblSollwert.TabIndex = 37;
             this.lblSollwert.Text = "0";
             this.lblSollwert.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -752,10 +752,10 @@ namespace AsBer.UserControls
             this.lblKeineUebernahme.EnableTheming = false;
             this.lblKeineUebernahme.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblKeineUebernahme.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblKeineUebernahme.Location = new System.Drawing.Point(296, 143);
+            this.lblKeineUebernahme.Location = new System.Drawing.Point(359, 143);
             this.lblKeineUebernahme.Margin = new System.Windows.Forms.Padding(0);
             this.lblKeineUebernahme.Name = "lblKeineUebernahme";
-            this.lblKeineUebernahme.Size = new System.Drawing.Size(151, 27);
+            this.lblKeineUebernahme.Size = new System.Drawing.Size(171, 27);
             this.lblKeineUebernahme.TabIndex = 38;
             this.lblKeineUebernahme.Text = "0";
             this.lblKeineUebernahme.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -768,10 +768,10 @@ namespace AsBer.UserControls
             this.lblMaxVerguetung.EnableTheming = false;
             this.lblMaxVerguetung.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblMaxVerguetung.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblMaxVerguetung.Location = new System.Drawing.Point(448, 143);
+            this.lblMaxVerguetung.Location = new System.Drawing.Point(531, 143);
             this.lblMaxVerguetung.Margin = new System.Windows.Forms.Padding(0);
             this.lblMaxVerguetung.Name = "lblMaxVerguetung";
-            this.lblMaxVerguetung.Size = new System.Drawing.Size(151, 27);
+            this.lblMaxVerguetung.Size = new System.Drawing.Size(171, 27);
             this.lblMaxVerguetung.TabIndex = 39;
             this.lblMaxVerguetung.Text = "0";
             this.lblMaxVerguetung.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
@@ -783,7 +783,7 @@ namespace AsBer.UserControls
             this.lblAbzugsfaktorGrenzwert.EnableTheming = false;
             this.lblAbzugsfaktorGrenzwert.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
             this.lblAbzugsfaktorGrenzwert.ForeColor = System.Drawing.Color.FromArgb(((int)(((byte)(16)))), ((int)(((byte)(110)))), ((int)(((byte)(190)))));
-            this.lblAbzugsfaktorGrenzwert.Location = new System.Drawing.Point(600, 143);
+            this.lblAbzugsfaktorGrenzwert.Location = new System.Drawing.Point(703, 143);
             this.lblAbzugsfaktorGrenzwert.Margin = new System.Windows.Forms.Padding(0);
             this.lblAbzugsfaktorGrenzwert.Name = "lblAbzugsfaktorGrenzwert";
             this.lblAbzugsfaktorGrenzwert.Size = new System.Drawing.Size(120, 27);
@@ -798,7 +798,7 @@ namespace AsBer.UserControls
             this.Controls.Add(this.tlpMain);
             this.Margin = new System.Windows.Forms.Padding(0);
             this.Name = "HerkunftWerteSchichtdickeUserControl";
-            this.Size = new System.Drawing.Size(742, 171);
+            this.Size = new System.Drawing.Size(845, 171);
             this.tlpMain.ResumeLayout(false);
             this.tlpMain.PerformLayout();
             ((System.ComponentModel.ISupportInitialize)(this.lblHeader)).EndInit();
