@@ -48,7 +48,7 @@ namespace AsBer.Tests
             }
             string file = TempProjectFile();
             using (var stream = File.Create(file))
-                Serializer.Serialize(stream, new BauprojektModel { Strasse = "B 317", Baulos = "Los 4", BaufirmaID = baufirmaId, StrassentypID = 2, BnlwID = 2, Erstelldatum = new DateTime(2023, 5, 8), Stichtag = new DateTime(2023, 6, 1) });
+                Serializer.Serialize(stream, new BauprojektModel { Strasse = "B 317", Baulos = "Los 4", BaufirmaID = baufirmaId, StrassentypID = 2, BnlwID = 2, Stichtag = new DateTime(2023, 6, 1) });
 
             MainForm form = Ui.StartMainForm(file);
             try
@@ -59,6 +59,8 @@ namespace AsBer.Tests
                 Assert.Equal((object)2L, Value(form, "ddlStrassentyp"));
                 Assert.Equal((object)2L, Value(form, "ddlBNLW"));
                 Assert.Equal(new DateTime(2023, 6, 1), Ui.Find<DateTimePicker>(GeneralData(form), "dtpStichtag").Value);
+                // A date the file does not hold shows as today.
+                Assert.Equal(DateTime.Today, Ui.Find<DateTimePicker>(GeneralData(form), "dtpErstelldatum").Value.Date);
             }
             finally
             {

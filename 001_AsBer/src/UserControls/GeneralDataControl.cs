@@ -48,8 +48,8 @@ namespace AsBer.UserControls
                 ddlFirma.SelectedValue = model.FirmaID;
                 ddlSachbearbeiter.SelectedValue = model.SachbearbeiterID;
                 ddlBaufirma.SelectedValue = model.BaufirmaID;
-                dtpErstelldatum.Value = model.Erstelldatum;
-                dtpStichtag.Value = model.Stichtag;
+                SetDate(dtpErstelldatum, model.Erstelldatum);
+                SetDate(dtpStichtag, model.Stichtag);
                 tbStrasse.Text = model.Strasse;
                 tbKilometrierung.Text = model.Kilometrierung;
                 tbBaulos.Text = model.Baulos;
@@ -103,6 +103,14 @@ namespace AsBer.UserControls
         public void SetupBaufirmaBinding()
         {
             Bind(ddlBaufirma, userDB.Baufirma.OrderBy(x => x.Firmenname).ToList(), "Firmenname", "IdBaufirma");
+        }
+
+        /// <summary>
+        /// A date a project file does not hold (DateTime.MinValue) is shown as today.
+        /// </summary>
+        private static void SetDate(DateTimePicker dtp, DateTime date)
+        {
+            dtp.Value = date < dtp.MinDate ? DateTime.Today : date;
         }
 
         /// <summary>
