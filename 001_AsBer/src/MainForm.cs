@@ -861,6 +861,9 @@ namespace AsBer
                 }
             }
 
+            // The report's thickness summary covers all layers of the project model.
+            generalData.ModelData.Schichten = schichtOverview.SchichtModels;
+
             using(PDFSelectionForm frm = new PDFSelectionForm(schichtOverview.SchichtModels, generalData.ModelData, asberDB, userDB))
             {
                 frm.ShowDialog(this);
