@@ -137,10 +137,10 @@ namespace AsBer.PDF
 
             string[,] rows =
             {
-                { "Berichtersteller (Firma):", firma == null ? null : string.Join(", ", new[] { firma.Firmenname, firma.StrasseHausnummer, firma.PlzOrt }.Where(x => !string.IsNullOrEmpty(x))) },
+                { "Berichtersteller (Firma):", firma == null ? null : Adresse(firma.Firmenname, firma.StrasseHausnummer, firma.PlzOrt) },
                 { "Sachbearbeiter:", sachbearbeiter?.VollerName },
                 { "Erstelldatum:", $"{bp.Erstelldatum:d}" },
-                { "Baufirma:", baufirma == null ? null : string.Join(", ", new[] { baufirma.Firmenname, baufirma.StrasseHausnummer, baufirma.PlzOrt }.Where(x => !string.IsNullOrEmpty(x))) },
+                { "Baufirma:", baufirma == null ? null : Adresse(baufirma.Firmenname, baufirma.StrasseHausnummer, baufirma.PlzOrt) },
                 { "Straße:", bp.Strasse },
                 { "Kilometrierung:", bp.Kilometrierung },
                 { "Baulos:", bp.Baulos },
@@ -163,6 +163,14 @@ namespace AsBer.PDF
                 retval[i + 1, 1].AddParagraph(!string.IsNullOrEmpty(rows[i, 1]) ? rows[i, 1] : "-");
             }
             return retval;
+        }
+
+        /// <summary>
+        /// The given parts of a company's address, empty ones left out.
+        /// </summary>
+        private static string Adresse(params string[] teile)
+        {
+            return string.Join(", ", teile.Where(x => !string.IsNullOrEmpty(x)));
         }
 
         /// <summary>
