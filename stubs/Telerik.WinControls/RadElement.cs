@@ -2,6 +2,7 @@
 // An element that is shown on screen (ribbon buttons, status label...) owns a Windows Forms control,
 // its View; the element's text, enabled state, visibility and colours are passed on to it.
 using System;
+using System.Collections.Generic;
 using System.Collections.ObjectModel;
 using System.Drawing;
 using System.Net;
@@ -172,7 +173,7 @@ namespace Telerik.WinControls
         }
     }
 
-    /// <summary>Telerik's HTML-like text (&lt;html&gt;, &lt;b&gt;, &lt;br/&gt;, &lt;span style&gt;...) reduced to the text it shows.</summary>
+    /// <summary>Telerik's HTML-like text (&lt;html&gt;, &lt;b&gt;, &lt;br/&gt;, &lt;span style&gt;...) reduced to the text it shows and the colours of its lines.</summary>
     internal static class HtmlText
     {
         internal static string Plain(string text)
@@ -180,6 +181,40 @@ namespace Telerik.WinControls
             if (text == null || !text.TrimStart().StartsWith("<html>", StringComparison.OrdinalIgnoreCase)) return text;
             text = Regex.Replace(text, @"<br\s*/?>", "\n", RegexOptions.IgnoreCase);
             return WebUtility.HtmlDecode(Regex.Replace(text, "<[^>]*>", ""));
+        }
+
+        /// <summary>
+        /// The lines of the text, each with the colour a &lt;span style="color: ..."&gt; gives its text
+        /// (Color.Empty where none does; a line takes the first colour given to its text); null when
+        /// the markup colours nothing.
+        /// </summary>
+        internal static List<KeyValuePair<string, Color>> ColouredLines(string text)
+        {
+            if (Plain(text) == text) return null; // no markup
+            var lines = new List<KeyValuePair<string, Color>>();
+            string line = "";
+            Color colour = Color.Empty, lineColour = Color.Empty;
+            foreach (Match m in Regex.Matches(text + "<br>", @"<(/?)(\w+)[^>]*>|[^<]+"))
+            {
+                string tag = m.Groups[2].Value.ToLowerInvariant();
+                if (tag == "br")
+                {
+                    lines.Add(new KeyValuePair<string, Color>(WebUtility.HtmlDecode(line), lineColour));
+                    line = "";
+                    lineColour = Color.Empty;
+                }
+                else if (tag == "span")
+                {
+                    Match style = Regex.Match(m.Value, @"color:\s*([#\w]+)");
+                    colour = m.Groups[1].Value == "/" ? Color.Empty : style.Success ? ColorTranslator.FromHtml(style.Groups[1].Value) : colour;
+                }
+                else if (tag == "")
+                {
+                    line += m.Value;
+                    if (lineColour.IsEmpty) lineColour = colour;
+                }
+            }
+            return lines.Exists(l => !l.Value.IsEmpty) ? lines : null;
         }
     }
 }
