@@ -52,7 +52,7 @@ Public Class frmOPTKonfiguration
             txtSYSProxyPassword2.Text = txtSYSProxyPassword.Text
             txtSYSProxyDomain.Text = strSYSProxyDomain
 
-            cmbAuthentifizierungstyp.SelectedValue = strSYSProxyAuthType
+            cmbAuthentifizierungstyp.SelectedValue = CLng(strSYSProxyAuthType)
 
         Catch ex As ArgumentException
             ' An ArgumentException leaves the remaining fields unfilled and shows no message.
@@ -145,11 +145,11 @@ Public Class frmOPTKonfiguration
         cmbAuthentifizierungstyp.DataSource = tabAuthType
         cmbAuthentifizierungstyp.DisplayMember = "strAuthType"
         ' SelectedValue is the numeric code (Int64), and this code is what gets saved to
-        ' ProxyAuthType.
+        ' ProxyAuthType. It is set as a Long: Mono's ComboBox finds a value of that type only.
         cmbAuthentifizierungstyp.ValueMember = "intAuthType"
 
         'Anzeigen
-        cmbAuthentifizierungstyp.SelectedValue = 0
+        cmbAuthentifizierungstyp.SelectedValue = 0L
 
     End Sub
 
@@ -336,7 +336,7 @@ Public Class frmOPTKonfiguration
                 ' A server entered while Anonymous (0) is selected switches the type to Basic (1).
                 If cmbAuthentifizierungstyp.SelectedValue = 0 Then
 
-                    cmbAuthentifizierungstyp.SelectedValue = 1
+                    cmbAuthentifizierungstyp.SelectedValue = 1L
 
                 End If
 

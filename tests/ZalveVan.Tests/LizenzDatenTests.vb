@@ -1,4 +1,6 @@
+Imports System.Data.SQLite
 Imports System.IO
+Imports System.Reflection
 Imports System.Security.AccessControl
 Imports Xunit
 Imports ZalveVan
@@ -57,6 +59,40 @@ Public Class LizenzDatenTests
         Assert.True(aktOrdner.bolWrite)
         Assert.False(aktFehlt.bolInOrdnung)
         Assert.False(aktFehlt.bolWrite Or aktFehlt.bolFullControl)
+    End Sub
+
+    <Fact>
+    Public Sub LizenzLoeschen_ListsTheStoredLicence_AndItsDeletionRemovesIt()
+        Dim strOrdner As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString)
+        Directory.CreateDirectory(strOrdner)
+        MakeExtractDB("RENBEDORLic", strOrdner, "RENBEDORLic.fgd")
+        Dim strDatei As String = Path.Combine(strOrdner, "RENBEDORLic.fgd")
+        strConnectionWrite = "Provider='Microsoft.Jet.OLEDB.4.0';Jet OLEDB:Database Password='YOUR_DB_PASSWORD';Data Source='" & strDatei & "';"
+        strConnectionRead = strConnectionWrite & "Mode=Read|Share Exclusive;"
+        Using conDatei As New SQLiteConnection("Data Source=" & strDatei)
+            conDatei.Open()
+            Using cmdZeile As New SQLiteCommand("INSERT INTO staLizenzen (IDLizenzen, Lizenznummer, Name, Ort, Lizenzkey, Registrierung, Freischaltung) VALUES (@id, 7, @name, 'Wien', 'KEY', 'REG', 'FREI')", conDatei)
+                cmdZeile.Parameters.AddWithValue("@id", Guid.NewGuid.ToString)
+                cmdZeile.Parameters.AddWithValue("@name", "Muster Bau GmbH")
+                cmdZeile.ExecuteNonQuery()
+            End Using
+        End Using
+
+        Using frmLoeschen As New frmLizenzAssistentLoeschen
+            frmLoeschen.MakeLizenzListe()
+            Assert.Equal("Muster Bau GmbH", frmLoeschen.txtTab1Name.Text)
+            Assert.Equal("Wien", frmLoeschen.txtTab1Ort.Text)
+
+            ' what the window does once the service has deactivated the licence
+            Dim bolGeloescht As Boolean = GetType(frmLizenzAssistentLoeschen).GetMethod("Datenschreiben", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frmLoeschen, {strOrdner, "Muster Bau GmbH", "Wien", "KEY", "REG", "FREI"})
+            Assert.True(bolGeloescht)
+        End Using
+
+        Using conDatei As New SQLiteConnection("Data Source=" & strDatei)
+            conDatei.Open()
+            Assert.Equal(0L, New SQLiteCommand("SELECT COUNT(*) FROM staLizenzen", conDatei).ExecuteScalar())
+        End Using
+        Directory.Delete(strOrdner, True)
     End Sub
 
 End Class
