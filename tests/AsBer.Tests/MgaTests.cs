@@ -281,5 +281,29 @@ namespace AsBer.Tests
                 Ui.Close(main);
             }
         }
+
+        [Fact]
+        public void ZuordnungTyppruefungen_AssignsTheAnalysesOfATypeTestNeverShown()
+        {
+            // The dialog adds type test 2 with one analysis; it is never shown.
+            SchichtModel sm = Layer();
+            sm.LeistungsErklaerungAnzahl = 2;
+            MainForm main = Open(sm);
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    Ui.Call(Ui.Field(f, "bohrkernControl"), "btnSelectAllMGA_Click");
+                    Assert.Empty(Ui.Run(() => Ok(f)));
+                });
+
+                Assert.All(Model(main).LstBohrkerne, bk => Assert.Equal(new[] { (1, 1), (1, 2), (2, 1) },
+                    bk.LstAuswahlMischgutanalysen.Select(x => (x.LeistungserklaerungNummer, x.Nummer))));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
     }
 }

@@ -118,6 +118,32 @@ namespace AsBer.ZuordnungTP
 				}
 			}
 
+			foreach (var typPruefung in sm.LstLeistungserklaerungen)
+			{
+				//Mischgutanalysen
+				if (typPruefung.LstMischgutanalysen == null)
+				{
+					typPruefung.LstMischgutanalysen = new List<LeistungserklaerungMGAModel>();
+				}
+				else if (typPruefung.LstMischgutanalysen.Count > typPruefung.AnzahlMGA) {
+					while (typPruefung.LstMischgutanalysen.Count > typPruefung.AnzahlMGA)
+					{
+						typPruefung.LstMischgutanalysen.RemoveAt(typPruefung.LstMischgutanalysen.Count - 1);
+					}
+				}
+
+				for (int i = 0; i < typPruefung.AnzahlMGA; i++)
+				{
+					var nummer = i + 1;
+					var mgaModel = typPruefung.LstMischgutanalysen.SingleOrDefault(x => x.LeistungserklaerungNummer == typPruefung.Nummer && x.Nummer == nummer);
+					if (mgaModel == null)
+					{
+						mgaModel = new LeistungserklaerungMGAModel() { LeistungserklaerungNummer = typPruefung.Nummer, Nummer = nummer };
+						typPruefung.LstMischgutanalysen.Add(mgaModel);
+					}
+				}
+			}
+
 			mgaControl.GesamtPrueflosflaeche = sm.Flaeche;
 
 			// Called directly to show the first test; prevSelectedLENummer is still -1 here, so
@@ -261,32 +287,6 @@ namespace AsBer.ZuordnungTP
 
 		protected override void SaveData()
 		{
-			foreach (var typPruefung in sm.LstLeistungserklaerungen)
-			{
-				//Mischgutanalysen
-				if (typPruefung.LstMischgutanalysen == null)
-				{
-					typPruefung.LstMischgutanalysen = new List<LeistungserklaerungMGAModel>();
-				}
-				else if (typPruefung.LstMischgutanalysen.Count > typPruefung.AnzahlMGA) {
-					while (typPruefung.LstMischgutanalysen.Count > typPruefung.AnzahlMGA)
-					{
-						typPruefung.LstMischgutanalysen.RemoveAt(typPruefung.LstMischgutanalysen.Count - 1);
-					}
-				}
-
-				for (int i = 0; i < typPruefung.AnzahlMGA; i++)
-				{
-					var nummer = i + 1;
-					var mgaModel = typPruefung.LstMischgutanalysen.SingleOrDefault(x => x.LeistungserklaerungNummer == typPruefung.Nummer && x.Nummer == nummer);
-					if (mgaModel == null)
-					{
-						mgaModel = new LeistungserklaerungMGAModel() { LeistungserklaerungNummer = typPruefung.Nummer, Nummer = nummer };
-						typPruefung.LstMischgutanalysen.Add(mgaModel);
-					}
-				}
-			}
-
 			mgaControl.SaveData();
 
 			sm.LEZuordnungOK = true;
