@@ -305,5 +305,37 @@ namespace AsBer.Tests
                 Ui.Close(main);
             }
         }
+
+        [Fact]
+        public void ZuordnungTyppruefungen_SplitsARenamedCoreAndKeepsTheOtherCoresEdits()
+        {
+            MainForm main = Open(Layer());
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    var rows = (TableLayoutPanel)Ui.Field(Ui.Field(f, "bohrkernControl"), "tlpData");
+                    // Core 1: 600 m² and analysis 2 as well; core 2: renamed, 400 m², split in two.
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 0)).Value = 600;
+                    ((RadCheckedListDataItem)((RadCheckedDropDownList)rows.GetControlFromPosition(2, 0)).Items[1]).Checked = true;
+                    rows.GetControlFromPosition(0, 1).Text = "BK 2";
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 1)).Value = 400;
+                    Ui.Run(() => Ui.Click(rows.GetControlFromPosition(3, 1)), e =>
+                    {
+                        ((RadSpinEditor)Ui.Field(e, "seAnzahl")).Value = 1;
+                        Ui.Call(e, "BtnAddBK_Click");
+                        Ok(e);
+                    });
+                    Assert.Empty(Ui.Run(() => Ok(f)));
+                });
+
+                Assert.Equal(new[] { "1: 600 m², 1 2", "BK 2: 200 m², 2", "BK 2A: 200 m², 2" }, Model(main).LstBohrkerne.OrderBy(x => x.Bezeichnung)
+                    .Select(x => $"{x.Bezeichnung}: {x.Prueflosflaeche} m², " + string.Join(" ", x.LstAuswahlMischgutanalysen.Select(m => m.Nummer))));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
     }
 }

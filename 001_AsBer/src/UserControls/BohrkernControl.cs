@@ -135,6 +135,7 @@ namespace AsBer.UserControls
 
         private void BkData_EingrenzungChanged(object sender, EingrenzungChangedEventArgs e)
         {
+            this.SaveData();
             (string name, float flaeche) originalBK = e.LstNewBK.First();
 
             // The first entry is the core being split, carrying its new area. Single throws if no
