@@ -179,6 +179,31 @@ namespace AsBer.Tests
         }
 
         [Fact]
+        public void Mischgutuntersuchung_KeepsEachCoresAnalysesOfItsOwnTypeTest()
+        {
+            // A second type test like the first; core 2 chose its analysis 2.
+            SchichtModel sm = Layer();
+            var le2 = (LeistungserklaerungModel)sm.LstLeistungserklaerungen[0].Clone();
+            le2.Nummer = 2;
+            le2.LstMischgutanalysen.ForEach(x => x.LeistungserklaerungNummer = 2);
+            sm.LstLeistungserklaerungen.Add(le2);
+            sm.LeistungsErklaerungAnzahl = 2;
+            sm.LstBohrkerne[1].LstAuswahlMischgutanalysen[0] = le2.LstMischgutanalysen[1];
+            sm.LstLeistungserklaerungen.SelectMany(x => x.LstMischgutanalysen).ToList().ForEach(x => x.Raumdichte = 2400);
+            MainForm main = Open(sm);
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtMischgutuntersuchung_Click"), f => Assert.Empty(Ui.Run(() => Ok(f))));
+                Assert.Equal(new[] { "TP 1 PR 1", "TP 2 PR 2" }, Model(main).LstBohrkerne.Select(bk =>
+                    string.Join(" + ", bk.LstAuswahlMischgutanalysen.Select(x => $"TP {x.LeistungserklaerungNummer} PR {x.Nummer}"))));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
         public void Qualitaetsabzuege_ShowsTheTotalsOfAFullyCalculatedLayerWithTheirCaps()
         {
             SchichtModel sm = Layer();

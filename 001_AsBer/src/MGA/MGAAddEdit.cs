@@ -427,8 +427,7 @@ namespace AsBer.MGA
 		/// <summary>
 		/// Marks the calculation as done and replaces each core's chosen analyses with the matching
 		/// instances from the declarations. The match is on declaration number and analysis number.
-		/// Choices with no match are dropped, and a match found in several declarations is added
-		/// for each.
+		/// Choices with no match are dropped.
 		/// </summary>
 		protected override void SaveData()
 		{
@@ -446,7 +445,7 @@ namespace AsBer.MGA
 						{
 							// The le.Nummer check also skips analyses whose own declaration number
 							// differs from the list that holds them.
-							if (le.Nummer == mga2.LeistungserklaerungNummer && mga.Nummer == mga2.Nummer)
+							if (le.Nummer == mga2.LeistungserklaerungNummer && mga.LeistungserklaerungNummer == mga2.LeistungserklaerungNummer && mga.Nummer == mga2.Nummer)
 							{
 								lstMGA.Add(mga2);
 							}
