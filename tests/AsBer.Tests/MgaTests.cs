@@ -255,6 +255,32 @@ namespace AsBer.Tests
         }
 
         [Fact]
+        public void Qualitaetsabzuege_CapsEachCoreWithTheLayersOwnCap()
+        {
+            SchichtModel sm = Layer();
+            sm.MischgutCalculationOK = sm.SchichtCalculationOK = true;
+            // The layer's cap of 5 % ("Schichtdicke etc.", "Deckelung") limits core 1's -900 to
+            // 5 % of its 500 m² × € 10; core 2 keeps its -100.
+            sm.MaxMischgutAbzug = 5;
+            sm.LstBohrkerne[0].AbzugVerdichtungsgrad = -900;
+            sm.LstBohrkerne[1].AbzugHohlraumgehalt = -100;
+            MainForm main = Open(sm);
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZusammenfassungQualitaetsabzuege_Click"), f =>
+                {
+                    Assert.Equal((-350.0).ToString("C2"), ((RadLabel)Ui.Field(Ui.Field(f, "qaSchichtDatenControl"), "lblGesamtAbzugAbrechenbar")).Text);
+                    Assert.Equal(-350, ((QAGesamtControl)Ui.Field(f, "qaGesamtControl")).AbzugAsphalt);
+                    Ok(f);
+                });
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
         public void ZuordnungTyppruefungen_DividesTheAreaAssignsTheAnalysesAndSplitsACore()
         {
             SchichtModel sm = Layer();

@@ -57,7 +57,7 @@ namespace AsBer.Qualitaetsabzuege
                 // Caps are stored as fractions and were scaled to percent above, hence the
                 // division by 100 here. Example: area 500, unit price 12.40, cap 3 % gives 186.00,
                 // applied as -186.00.
-                double maxAbzug = Math.Round(boh.Prueflosflaeche * (double)sm.Einheitspreis * deckelungSchicht / 100, 2, MidpointRounding.AwayFromZero);
+                double maxAbzug = Math.Round(boh.Prueflosflaeche * (double)sm.Einheitspreis * (sm.MaxMischgutAbzug ?? deckelungSchicht) / 100, 2, MidpointRounding.AwayFromZero);
                 maxAbzug *= -1;
 
                 // Deductions are negative, so Math.Max picks the smaller deduction, limiting each
