@@ -50,7 +50,7 @@ namespace AsBer.Tests
         /// <summary>
         /// The main window with a project file holding the layer, its first layer selected.
         /// </summary>
-        private static MainForm Open(SchichtModel sm)
+        internal static MainForm Open(SchichtModel sm)
         {
             var bm = new BauprojektModel
             {

@@ -103,5 +103,32 @@ namespace AsBer.Tests
                 Ui.Close(main);
             }
         }
+
+        [Fact]
+        public void PdfDokument_LeavesOutTheLimitsTheDialogShowsDisabled()
+        {
+            string pdf = Path.Combine(Path.GetTempPath(), "PdfTests.Grenzwerte.pdf");
+            File.Delete(pdf);
+            // Mix type 1 (A2) has no voids rule and the layer no primer: "Schichtdicke etc." greys
+            // both limit tables.
+            MainForm main = MgaTests.Open(Layer(1, -500, -400));
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZusammenfassungPDF_Click"), f =>
+                {
+                    foreach (string name in new[] { "cbDetailsSchichten", "cbSchichtbezogeneDetails", "cbSchichtbezogeneGrenzwerte" })
+                        ((RadCheckBox)Ui.Field(f, name)).Checked = true;
+                    Ui.Run(() => Ui.Click((Control)Ui.Field(f, "btnOK")), Ui.FileName(pdf), Ui.Press(DialogResult.OK));
+                });
+
+                string text = PdfText(pdf);
+                Assert.Matches(@"(?m)^\s*Verdichtungsgrad\s*$", text);
+                Assert.DoesNotMatch(@"(?m)^\s*(Hohlraumgehalt|Schichtverbund)\s*$", text);
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
     }
 }

@@ -189,12 +189,12 @@ namespace AsBer.PDF
         }
 
         /// <summary>
-        /// A label becomes a heading, a panel of user controls its visible parts in turn, a user
-        /// control or a table panel of labels and editors a table.
+        /// A label becomes a heading, a panel of user controls its visible, enabled parts in turn, a
+        /// user control or a table panel of labels and editors a table.
         /// </summary>
         private static void AddControl(Section section, Control control)
         {
-            if (!control.Visible)
+            if (!control.Visible || !control.Enabled)
                 return;
 
             if (control is RadLabel)
