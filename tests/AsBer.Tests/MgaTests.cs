@@ -50,7 +50,7 @@ namespace AsBer.Tests
         /// <summary>
         /// The main window with a project file holding the layer, its first layer selected.
         /// </summary>
-        private static MainForm Open(SchichtModel sm)
+        internal static MainForm Open(SchichtModel sm)
         {
             var bm = new BauprojektModel
             {
@@ -179,6 +179,31 @@ namespace AsBer.Tests
         }
 
         [Fact]
+        public void Mischgutuntersuchung_KeepsEachCoresAnalysesOfItsOwnTypeTest()
+        {
+            // A second type test like the first; core 2 chose its analysis 2.
+            SchichtModel sm = Layer();
+            var le2 = (LeistungserklaerungModel)sm.LstLeistungserklaerungen[0].Clone();
+            le2.Nummer = 2;
+            le2.LstMischgutanalysen.ForEach(x => x.LeistungserklaerungNummer = 2);
+            sm.LstLeistungserklaerungen.Add(le2);
+            sm.LeistungsErklaerungAnzahl = 2;
+            sm.LstBohrkerne[1].LstAuswahlMischgutanalysen[0] = le2.LstMischgutanalysen[1];
+            sm.LstLeistungserklaerungen.SelectMany(x => x.LstMischgutanalysen).ToList().ForEach(x => x.Raumdichte = 2400);
+            MainForm main = Open(sm);
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtMischgutuntersuchung_Click"), f => Assert.Empty(Ui.Run(() => Ok(f))));
+                Assert.Equal(new[] { "TP 1 PR 1", "TP 2 PR 2" }, Model(main).LstBohrkerne.Select(bk =>
+                    string.Join(" + ", bk.LstAuswahlMischgutanalysen.Select(x => $"TP {x.LeistungserklaerungNummer} PR {x.Nummer}"))));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
         public void Qualitaetsabzuege_ShowsTheTotalsOfAFullyCalculatedLayerWithTheirCaps()
         {
             SchichtModel sm = Layer();
@@ -222,6 +247,32 @@ namespace AsBer.Tests
                 Assert.Single(seen);
                 var bm = (BauprojektModel)Ui.Call(Ui.Field(main, "generalData"), "get_ModelData");
                 Assert.Equal(10, bm.MaxGesamtAbzug);
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void Qualitaetsabzuege_CapsEachCoreWithTheLayersOwnCap()
+        {
+            SchichtModel sm = Layer();
+            sm.MischgutCalculationOK = sm.SchichtCalculationOK = true;
+            // The layer's cap of 5 % ("Schichtdicke etc.", "Deckelung") limits core 1's -900 to
+            // 5 % of its 500 m² × € 10; core 2 keeps its -100.
+            sm.MaxMischgutAbzug = 5;
+            sm.LstBohrkerne[0].AbzugVerdichtungsgrad = -900;
+            sm.LstBohrkerne[1].AbzugHohlraumgehalt = -100;
+            MainForm main = Open(sm);
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZusammenfassungQualitaetsabzuege_Click"), f =>
+                {
+                    Assert.Equal((-350.0).ToString("C2"), ((RadLabel)Ui.Field(Ui.Field(f, "qaSchichtDatenControl"), "lblGesamtAbzugAbrechenbar")).Text);
+                    Assert.Equal(-350, ((QAGesamtControl)Ui.Field(f, "qaGesamtControl")).AbzugAsphalt);
+                    Ok(f);
+                });
             }
             finally
             {
@@ -275,6 +326,62 @@ namespace AsBer.Tests
                 Assert.Equal(new[] { "1", "1A", "2" }, result.LstBohrkerne.Select(x => x.Bezeichnung).OrderBy(x => x));
                 Assert.Equal(3, result.BohrkernAnzahl);
                 Assert.All(result.LstBohrkerne, bk => Assert.Equal(new[] { 1, 2 }, bk.LstAuswahlMischgutanalysen.Select(x => x.Nummer)));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void ZuordnungTyppruefungen_AssignsTheAnalysesOfATypeTestNeverShown()
+        {
+            // The dialog adds type test 2 with one analysis; it is never shown.
+            SchichtModel sm = Layer();
+            sm.LeistungsErklaerungAnzahl = 2;
+            MainForm main = Open(sm);
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    Ui.Call(Ui.Field(f, "bohrkernControl"), "btnSelectAllMGA_Click");
+                    Assert.Empty(Ui.Run(() => Ok(f)));
+                });
+
+                Assert.All(Model(main).LstBohrkerne, bk => Assert.Equal(new[] { (1, 1), (1, 2), (2, 1) },
+                    bk.LstAuswahlMischgutanalysen.Select(x => (x.LeistungserklaerungNummer, x.Nummer))));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void ZuordnungTyppruefungen_SplitsARenamedCoreAndKeepsTheOtherCoresEdits()
+        {
+            MainForm main = Open(Layer());
+            try
+            {
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    var rows = (TableLayoutPanel)Ui.Field(Ui.Field(f, "bohrkernControl"), "tlpData");
+                    // Core 1: 600 m² and analysis 2 as well; core 2: renamed, 400 m², split in two.
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 0)).Value = 600;
+                    ((RadCheckedListDataItem)((RadCheckedDropDownList)rows.GetControlFromPosition(2, 0)).Items[1]).Checked = true;
+                    rows.GetControlFromPosition(0, 1).Text = "BK 2";
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 1)).Value = 400;
+                    Ui.Run(() => Ui.Click(rows.GetControlFromPosition(3, 1)), e =>
+                    {
+                        ((RadSpinEditor)Ui.Field(e, "seAnzahl")).Value = 1;
+                        Ui.Call(e, "BtnAddBK_Click");
+                        Ok(e);
+                    });
+                    Assert.Empty(Ui.Run(() => Ok(f)));
+                });
+
+                Assert.Equal(new[] { "1: 600 m², 1 2", "BK 2: 200 m², 2", "BK 2A: 200 m², 2" }, Model(main).LstBohrkerne.OrderBy(x => x.Bezeichnung)
+                    .Select(x => $"{x.Bezeichnung}: {x.Prueflosflaeche} m², " + string.Join(" ", x.LstAuswahlMischgutanalysen.Select(m => m.Nummer))));
             }
             finally
             {
