@@ -301,26 +301,26 @@ namespace AsBer.UserControls
         // that first assignment while Tag is still null.
         seEPIst.Tag = data;
         lstData.Add(data);
+      }
 
-        // This runs once per lot with the same value. If le has no lots, the enabled flag from le
-        // is never applied. Each assignment recalculates every row through SetEnabledOrDisabled.
-        switch (mgaTyp)
-        {
-          case AsphaltEigenschaftTyp.Bindemittelgehalt:
-            IsEnabled = le.BindemittelgehaltEnabled;
-            break;
-          case AsphaltEigenschaftTyp.Siebdurchgang0063:
-            IsEnabled = le.Siebdurchgang0063Enabled;
-            break;
-          case AsphaltEigenschaftTyp.Siebdurchgang2:
-            IsEnabled = le.Siebdurchgang2Enabled;
-            break;
-          case AsphaltEigenschaftTyp.SiebdurchgangGrobsieb:
-            IsEnabled = le.SiebdurchgangGrobsiebEnabled;
-            break;
-          default:
-            break;
-        }
+      // This runs once after all lots are added, so the enabled flag from le is applied even when
+      // there are no lots. The assignment recalculates every row through SetEnabledOrDisabled.
+      switch (mgaTyp)
+      {
+        case AsphaltEigenschaftTyp.Bindemittelgehalt:
+          IsEnabled = le.BindemittelgehaltEnabled;
+          break;
+        case AsphaltEigenschaftTyp.Siebdurchgang0063:
+          IsEnabled = le.Siebdurchgang0063Enabled;
+          break;
+        case AsphaltEigenschaftTyp.Siebdurchgang2:
+          IsEnabled = le.Siebdurchgang2Enabled;
+          break;
+        case AsphaltEigenschaftTyp.SiebdurchgangGrobsieb:
+          IsEnabled = le.SiebdurchgangGrobsiebEnabled;
+          break;
+        default:
+          break;
       }
     }
 
@@ -418,8 +418,13 @@ namespace AsBer.UserControls
               data.LblAbzug.ForeColor = SystemColors.ControlText;
               data.LblAbzug.BackColor = Utils.ColorlKeineUebernahme;
               data.SpinEditorIstWert.BackColor = Utils.ColorlKeineUebernahme;
-              // This path returns before SetAbzugLabel, SetSumAbzuege and AbzugChanged at the end
-              // of the method. AbzugInfo also keeps its earlier value here.
+              data.LblAbzug.Cursor = Cursors.Default;
+              data.AbzugInfo = null;
+              // This path returns early, so it runs SetAbzugLabel, SetSumAbzuege and AbzugChanged
+              // itself.
+              data.SetAbzugLabel();
+              SetSumAbzuege();
+              AbzugChanged?.Invoke(this, new EventArgs());
               return;
             }
             else
