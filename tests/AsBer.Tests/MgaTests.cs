@@ -134,6 +134,20 @@ namespace AsBer.Tests
                     Assert.Equal(-250, caps[0].Abzug, 6);
                     Assert.Equal(-162.5, caps[1].Abzug, 6);
 
+                    // PSV 46 against 50 - 3 gets the factor of a gap of 1 (5 %). With the contract's
+                    // limit of 10 below 50, 44 lies in the band but its gap of 3 has no factor, so
+                    // the lot is not accepted and its deduction is gone.
+                    object psvControl = Ui.Field(Ui.Field(f, "leControl2"), "psvControl");
+                    LEInputData psv = ((List<LEInputData>)Ui.Field(psvControl, "lstData"))[0];
+                    psv.SpinEditorIstWert.Value = 46;
+                    Assert.Equal(-250, psv.MGA.AbzugPSV.Value, 6);
+                    ((RadSpinEditor)Ui.Field(Ui.Field(f, "psvControl"), "seKeineUebernahmeUnterGrenze")).Value = 10;
+                    psv.SpinEditorIstWert.Value = 44;
+                    Assert.True(psv.MGA.KeineUebernahmePSV);
+                    Assert.Null(psv.AbzugInfo);
+                    Assert.Equal("Summe Abzüge: - ", ((RadLabel)Ui.Field(psvControl, "lblSummeAbzuege")).Text);
+                    psv.SpinEditorIstWert.Value = 50;
+
                     SetRaumdichte(f, 2400, 2400);
                     Ok(f);
                 });

@@ -247,19 +247,19 @@ namespace AsBer.UserControls {
                 // calculation.
                 seIst.Tag = data;
                 lstData.Add(data);
-                // This runs once per lot, so every existing lot is recalculated again as each lot
-                // is added. With no lots the checkbox state is not applied at all.
-                if (mgaTyp == AsphaltEigenschaftTyp.Spurbildung) {
-                    IsEnabled = le.SpurbildungEnabled;
-                }
-                else if (mgaTyp == AsphaltEigenschaftTyp.PSV) {
-                    IsEnabled = le.PSVEnabled;
-                }
-                else if (mgaTyp == AsphaltEigenschaftTyp.Kalkhydrat) {
-                    seEP.Value = (decimal)le.SchichtModel.AnteilKA;
-                    seEP.Enabled = false;
-                    IsEnabled = le.KalkhydratEnabled;
-                }
+            }
+            // This runs once after all lots are added, so the checkbox state is applied even
+            // when there are no lots.
+            if (mgaTyp == AsphaltEigenschaftTyp.Spurbildung) {
+                IsEnabled = le.SpurbildungEnabled;
+            }
+            else if (mgaTyp == AsphaltEigenschaftTyp.PSV) {
+                IsEnabled = le.PSVEnabled;
+            }
+            else if (mgaTyp == AsphaltEigenschaftTyp.Kalkhydrat) {
+                seEP.Value = (decimal)le.SchichtModel.AnteilKA;
+                IsEnabled = le.KalkhydratEnabled;
+                seEP.Enabled = false;
             }
         }
         private void SpinEditorIstWert_ValueChanged(object sender, EventArgs e) {
@@ -398,9 +398,9 @@ namespace AsBer.UserControls {
                             data.LblAbzug.ForeColor = System.Drawing.SystemColors.ControlText;
                             data.LblAbzug.BackColor = Utils.ColorlKeineUebernahme;
                             data.SpinEditorIstWert.BackColor = Utils.ColorlKeineUebernahme;
-                            // Returns early, so SetAbzugLabel, SetSumAbzuege and AbzugChanged at
-                            // the end of this method are not reached in this case.
-                            return;
+                            // Marks the lot as not acceptable, so the shared handling at the end
+                            // of this method applies in this case.
+                            KeineUebernahme = true;
                         }
                         else {
                             // Here the factor is a percentage of the lot value. Example: area
