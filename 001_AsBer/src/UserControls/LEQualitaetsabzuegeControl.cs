@@ -137,9 +137,9 @@ namespace AsBer.UserControls
                 data.SetAbzug();
             }
 
-            // This local hides the field, so SumAbzug keeps its earlier value and only the label
-            // changes.
-            double dblSumAbzug = 0;
+            // The total is kept in the field, so SumAbzug returns the same value the label
+            // shows.
+            dblSumAbzug = 0;
             foreach (LEAbzugData data in lstData)
             {
                 // Analyses with KeineUebernahme set still show their row but are left out of the
