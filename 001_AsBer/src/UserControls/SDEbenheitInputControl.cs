@@ -192,6 +192,7 @@ namespace AsBer.UserControls
                     seIstWert.Tag = sd;
                     seBreite.Tag = sd;
                     lstData.Add(sd);
+                    nummer++;
                 }
             }
             else if ((int)this.seAnzahlEbenheit.Value < lstData.Count)
