@@ -87,6 +87,7 @@ namespace AsBer.ZuordnungTP
                 // prüfen, wie wert für neuen BK eingetragen wird: >= 20% der Prüflosfläche
                 // Wert in Klammern ist der Mindestwert laut RVS für die Eingrenzung
                 float aktWertGesamt = 0;
+                bool gewarnt = false;
                 foreach (GridViewRowInfo dr in this.gvBK.Rows)
                 {
                     // The cast assumes the area cell holds a boxed float, as the float column type
@@ -96,11 +97,11 @@ namespace AsBer.ZuordnungTP
 
                     // Each row must hold at least 20 % of the original area; e.g. 50 m² gives a
                     // minimum of 10 m². On the first short row the user decides whether to go on,
-                    // and the loop stops there.
-                    if (aktWert < (float)this.bohrkernData.SpinEditorPrueflosflaeche.Value * 0.2f)
+                    // and the loop keeps summing the remaining rows.
+                    if (!gewarnt && aktWert < (float)this.bohrkernData.SpinEditorPrueflosflaeche.Value * 0.2f)
                     {
                         test = Utils.ShowWarningMessage("Laut RVS muss die Fläche der neuen Bohrkerne für die Eingrenzung mind. 20 % (das sind " + (this.bohrkernData.SpinEditorPrueflosflaeche.Value * 0.2m).ToString("0.##") + " m²) der ursprünglichen Prüflosfläche betragen! Bei Bohrkern " + dr.Cells[0].Value + " ist die Fläche kleiner als 20 % ursprünglichen Prüflosfläche! Wollen Sie trotzdem fortfahren?");
-                        break;
+                        gewarnt = true;
                     }
                 }
 
