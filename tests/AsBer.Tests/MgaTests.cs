@@ -348,6 +348,50 @@ namespace AsBer.Tests
         }
 
         [Fact]
+        public void ZuordnungTyppruefungen_ChecksEveryCoreAfterAWarningTheUserAccepted()
+        {
+            SchichtModel sm = Layer();
+            sm.Flaeche = 3000;
+            MainForm main = Open(sm);
+            try
+            {
+                List<string> eingrenzung = null, zuordnung = null;
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    var rows = (TableLayoutPanel)Ui.Field(Ui.Field(f, "bohrkernControl"), "tlpData");
+                    // Core 1 (500 m²) split in three: 1 gets under 20 % and is accepted, but the
+                    // three together hold more than the 500 m².
+                    Ui.Run(() => Ui.Click(rows.GetControlFromPosition(3, 0)), e =>
+                    {
+                        ((RadSpinEditor)Ui.Field(e, "seAnzahl")).Value = 2;
+                        Ui.Call(e, "BtnAddBK_Click");
+                        var bk = ((RadGridView)Ui.Field(e, "gvBK")).Rows.ToList();
+                        bk[0].Cells[1].Value = 50f;
+                        bk[1].Cells[1].Value = bk[2].Cells[1].Value = 300f;
+                        eingrenzung = Ui.Run(() => Ok(e), Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.OK));
+                        e.DialogResult = DialogResult.Cancel;
+                    });
+
+                    // Core 1 over 2,000 m² is accepted, but core 2 has no area.
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 0)).Value = 3000;
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 1)).Value = 0;
+                    zuordnung = Ui.Run(() => Ok(f), Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.OK));
+                    Assert.True(f.Visible);
+                    f.DialogResult = DialogResult.Cancel;
+                });
+
+                Assert.Contains("Bei Bohrkern 1 ist die Fläche kleiner als 20 %", eingrenzung[0]);
+                Assert.Contains("Die Summe der Flächen darf nicht größer", eingrenzung[1]);
+                Assert.Contains("größer als 2.000 m²", zuordnung[0]);
+                Assert.Contains("Mindestens eine Prüflosfläche ist 0 m²!", zuordnung[1]);
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
         public void ZuordnungTyppruefungen_AssignsTheAnalysesOfATypeTestNeverShown()
         {
             // The dialog adds type test 2 with one analysis; it is never shown.

@@ -241,6 +241,7 @@ namespace AsBer.ZuordnungTP
 			DdlTyppruefung_SelectedIndexChanged(null, null);
 
 			bool bContinue = true;
+			bool bWarned = false;
 
 			if (!bohrkernControl.BezeichnungOK())
 			{
@@ -272,12 +273,14 @@ namespace AsBer.ZuordnungTP
 					return false;
 				}
 
-				// Over 2,000 m² is only a warning; the user may still save, and the loop stops
-				// after the first such core.
-				if (item.Prueflosflaeche > 2000)
+				// Over 2,000 m² is only a warning; the user may still save, and the warning is
+				// shown only once.
+				if (item.Prueflosflaeche > 2000 && !bWarned)
 				{
 					bContinue = Helpers.Utils.ShowWarningMessage("Mindestens einem Bohrkern wurde eine Prüflosfläche größer als 2.000 m² zugeordnet! Wollen Sie trotzdem speichern?");
-					break;
+					bWarned = true;
+					if (!bContinue)
+						break;
 				}
 			}
 
