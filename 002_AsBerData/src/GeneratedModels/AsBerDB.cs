@@ -1,4 +1,5 @@
 using System.IO;
+using System.Linq;
 using System.Reflection;
 using Microsoft.EntityFrameworkCore;
 using System.Deployment.Application;
@@ -772,7 +773,7 @@ namespace AsBerData.GeneratedModels
             // Walks every entry the context currently tracks and puts each one back to its last
             // loaded or saved state without touching the database. Entries that are Unchanged or
             // Detached match no case and are left as they are.
-            foreach (var entry in ChangeTracker.Entries())
+            foreach (var entry in ChangeTracker.Entries().ToList())
             {
                 switch (entry.State)
                 {
