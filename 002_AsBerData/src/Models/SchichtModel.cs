@@ -107,9 +107,9 @@ namespace AsBerData.Models
         {
             get
             {
-                // Throws when LstLeistungserklaerungen is null, which the numbered constructor
-                // leaves unset; callers must assign the list first.
-                foreach (LeistungserklaerungModel le in LstLeistungserklaerungen)
+                // LstLeistungserklaerungen may be null, which the numbered constructor
+                // leaves unset; a missing list is read as empty.
+                foreach (LeistungserklaerungModel le in LstLeistungserklaerungen ?? new List<LeistungserklaerungModel>())
                 {
                     // Each declaration check counts only when the property is enabled and its
                     // custom target exists, so a disabled property with leftover custom values
