@@ -22,6 +22,7 @@ namespace AsBerUserData
             if (deleteExistingDB || !File.Exists(databasePath))
             {
                 // create user db and define its tables
+                bool fileCreated = false;
                 try
                 {
                     string databaseFolderPath = Path.GetDirectoryName(databasePath);
@@ -31,13 +32,13 @@ namespace AsBerUserData
                     // CreateFile writes an empty file, replacing an existing one, so every earlier
                     // table and row is lost when deleteExistingDB is true.
                     SQLiteConnection.CreateFile(databasePath);
+                    fileCreated = true;
 
                     // define db
                     using (SQLiteConnection sqlcon = new SQLiteConnection(@"Data Source=" + databasePath))
                     {
-                        // The definition file is resolved against the current working directory,
-                        // not the program folder, so a different start directory makes this throw.
-                        string sqlCreateTable = File.ReadAllText(dataBaseDefinitionFileName);
+                        // The definition file is resolved against the program folder.
+                        string sqlCreateTable = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dataBaseDefinitionFileName));
                         sqlcon.Open();
 
                         using (SQLiteCommand command = new SQLiteCommand(sqlCreateTable, sqlcon))
@@ -52,8 +53,13 @@ namespace AsBerUserData
                 }
                 catch (Exception e)
                 {
-                    // A failure after CreateFile leaves an empty or partly defined database
-                    // behind, and the next call without deleteExistingDB treats it as existing.
+                    // A failure after CreateFile removes the empty or partly defined database,
+                    // so the next call creates it again.
+                    if (fileCreated)
+                    {
+                        try { File.Delete(databasePath); }
+                        catch (Exception) { }
+                    }
                     return (false, e.ToString());
                 }
             }

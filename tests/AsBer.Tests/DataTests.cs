@@ -17,8 +17,18 @@ namespace AsBer.Tests
         [Fact]
         public void CreateUserDB_MakesTheTablesThatAsBerUserDBStoresAFirmaIn()
         {
-            var (ok, message) = AsBerUserData.AsBerUserData.CreateUserDB(true);
-            Assert.True(ok, message);
+            // The program may be started from another folder; the definition lies beside it.
+            string folder = Environment.CurrentDirectory;
+            Environment.CurrentDirectory = Path.GetTempPath();
+            try
+            {
+                var (ok, message) = AsBerUserData.AsBerUserData.CreateUserDB(true);
+                Assert.True(ok, message);
+            }
+            finally
+            {
+                Environment.CurrentDirectory = folder;
+            }
 
             string id = Guid.NewGuid().ToString();
             using (var db = new AsBerUserDB())
