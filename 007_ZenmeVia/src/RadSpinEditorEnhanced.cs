@@ -44,9 +44,9 @@ namespace ZenmeVia
 				{
 					if (!string.IsNullOrEmpty(this.SpinElement.TextBoxItem.Text))
 					{
-						// Convert.ToDecimal throws on text that is not a number in the current
-						// culture.
-						decimal value = Convert.ToDecimal(this.SpinElement.TextBoxItem.Text);
+						// Text that is not a number in the current culture keeps the current value.
+						decimal value;
+						if (!decimal.TryParse(this.SpinElement.TextBoxItem.Text, out value)) value = this.Value;
 
 						if (value > this.Maximum) this.Value = this.Maximum;
 						else if (value < this.Minimum) this.Value = this.Minimum;
@@ -66,7 +66,8 @@ namespace ZenmeVia
 				{
 					if (!string.IsNullOrEmpty(this.SpinElement.TextBoxItem.Text))
 					{
-						decimal value = Convert.ToDecimal(this.SpinElement.TextBoxItem.Text);
+						decimal value;
+						if (!decimal.TryParse(this.SpinElement.TextBoxItem.Text, out value)) value = this.Value;
 
 						if (value > this.Maximum) this.Value = this.Maximum;
 						else if (value < this.Minimum) this.Value = this.Minimum;
@@ -97,15 +98,15 @@ namespace ZenmeVia
 			}
 			else if (e.KeyData == Keys.Delete || e.KeyData == Keys.Back)
 			{
-				// Clearing to null only applies when null input is enabled; otherwise the value
-				// resets to zero.
+				// Clearing to null only applies when null input is enabled; otherwise, when clearing
+				// is enabled, the value resets to zero.
 				if (this.ClearOnBackspaceOrDelete && this.EnableNullValueInput)
 				{
 					this.SpinElement.TextBoxItem.Clear();
 					NullableValue = null;
 					if (Value == 0) this.OnValueChanged(new EventArgs());
 				}
-				else
+				else if (this.ClearOnBackspaceOrDelete)
 				{
 					this.Value = 0;
 				}

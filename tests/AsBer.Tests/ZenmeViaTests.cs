@@ -42,6 +42,15 @@ namespace AsBer.Tests
                 editor.SpinElement.TextBoxItem.Text = "12,5";
                 Press(editor, Keys.Return);
                 Assert.Equal(12.5m, editor.Value);
+
+                // A partial entry keeps the value, with or without null input.
+                editor.SpinElement.TextBoxItem.Text = "-";
+                Press(editor, Keys.Return);
+                Assert.Equal(12.5m, editor.Value);
+                editor.EnableNullValueInput = true;
+                editor.SpinElement.TextBoxItem.Text = "-";
+                Press(editor, Keys.Return);
+                Assert.Equal(12.5m, editor.NullableValue);
             }
         }
 
