@@ -134,6 +134,20 @@ namespace AsBer.Tests
                     Assert.Equal(-250, caps[0].Abzug, 6);
                     Assert.Equal(-162.5, caps[1].Abzug, 6);
 
+                    // PSV 46 against 50 - 3 gets the factor of a gap of 1 (5 %). With the contract's
+                    // limit of 10 below 50, 44 lies in the band but its gap of 3 has no factor, so
+                    // the lot is not accepted and its deduction is gone.
+                    object psvControl = Ui.Field(Ui.Field(f, "leControl2"), "psvControl");
+                    LEInputData psv = ((List<LEInputData>)Ui.Field(psvControl, "lstData"))[0];
+                    psv.SpinEditorIstWert.Value = 46;
+                    Assert.Equal(-250, psv.MGA.AbzugPSV.Value, 6);
+                    ((RadSpinEditor)Ui.Field(Ui.Field(f, "psvControl"), "seKeineUebernahmeUnterGrenze")).Value = 10;
+                    psv.SpinEditorIstWert.Value = 44;
+                    Assert.True(psv.MGA.KeineUebernahmePSV);
+                    Assert.Null(psv.AbzugInfo);
+                    Assert.Equal("Summe Abzüge: - ", ((RadLabel)Ui.Field(psvControl, "lblSummeAbzuege")).Text);
+                    psv.SpinEditorIstWert.Value = 50;
+
                     SetRaumdichte(f, 2400, 2400);
                     Ok(f);
                 });
@@ -326,6 +340,50 @@ namespace AsBer.Tests
                 Assert.Equal(new[] { "1", "1A", "2" }, result.LstBohrkerne.Select(x => x.Bezeichnung).OrderBy(x => x));
                 Assert.Equal(3, result.BohrkernAnzahl);
                 Assert.All(result.LstBohrkerne, bk => Assert.Equal(new[] { 1, 2 }, bk.LstAuswahlMischgutanalysen.Select(x => x.Nummer)));
+            }
+            finally
+            {
+                Ui.Close(main);
+            }
+        }
+
+        [Fact]
+        public void ZuordnungTyppruefungen_ChecksEveryCoreAfterAWarningTheUserAccepted()
+        {
+            SchichtModel sm = Layer();
+            sm.Flaeche = 3000;
+            MainForm main = Open(sm);
+            try
+            {
+                List<string> eingrenzung = null, zuordnung = null;
+                Ui.Run(() => Ui.Call(main, "btnSchichtZuordnungCE_Click"), f =>
+                {
+                    var rows = (TableLayoutPanel)Ui.Field(Ui.Field(f, "bohrkernControl"), "tlpData");
+                    // Core 1 (500 m²) split in three: 1 gets under 20 % and is accepted, but the
+                    // three together hold more than the 500 m².
+                    Ui.Run(() => Ui.Click(rows.GetControlFromPosition(3, 0)), e =>
+                    {
+                        ((RadSpinEditor)Ui.Field(e, "seAnzahl")).Value = 2;
+                        Ui.Call(e, "BtnAddBK_Click");
+                        var bk = ((RadGridView)Ui.Field(e, "gvBK")).Rows.ToList();
+                        bk[0].Cells[1].Value = 50f;
+                        bk[1].Cells[1].Value = bk[2].Cells[1].Value = 300f;
+                        eingrenzung = Ui.Run(() => Ok(e), Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.OK));
+                        e.DialogResult = DialogResult.Cancel;
+                    });
+
+                    // Core 1 over 2,000 m² is accepted, but core 2 has no area.
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 0)).Value = 3000;
+                    ((RadSpinEditor)rows.GetControlFromPosition(1, 1)).Value = 0;
+                    zuordnung = Ui.Run(() => Ok(f), Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.OK));
+                    Assert.True(f.Visible);
+                    f.DialogResult = DialogResult.Cancel;
+                });
+
+                Assert.Contains("Bei Bohrkern 1 ist die Fläche kleiner als 20 %", eingrenzung[0]);
+                Assert.Contains("Die Summe der Flächen darf nicht größer", eingrenzung[1]);
+                Assert.Contains("größer als 2.000 m²", zuordnung[0]);
+                Assert.Contains("Mindestens eine Prüflosfläche ist 0 m²!", zuordnung[1]);
             }
             finally
             {
