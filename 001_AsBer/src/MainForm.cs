@@ -408,7 +408,7 @@ namespace AsBer
                     // At most five layers are allowed, the same limit btnStartSchichtenAdd_Click
                     // enforces. For example, a file with 5 layers disables "add", and one with 3
                     // leaves it on.
-                    btnSchichtAdd.Enabled = (m.Schichten.Count < 5);
+                    btnSchichtAdd.Enabled = (m.Schichten.Count < Utils.MaxNumSchichten);
                     btnSchichtDelete.Enabled = (m.Schichten.Count > 0);
                     //die Leistungserklärungen bekommen noch ein Schicht-Model angehängt
                     foreach (AsBerData.Models.SchichtModel s in m.Schichten)
@@ -536,7 +536,7 @@ namespace AsBer
         {
             // AddNewSchicht returns the new layer count. At 5 adding is disabled, and after any
             // add deletion becomes possible.
-            if (schichtOverview.AddNewSchicht() == 5)
+            if (schichtOverview.AddNewSchicht() == Utils.MaxNumSchichten)
             {
                 btnSchichtAdd.Enabled = false;
             }

@@ -52,7 +52,7 @@ namespace AsBer.MGA
             double dblMaxAbzug = MGA.Prueflosflaeche * Einheitspreis * (this.dblMaxAbzug / 100);
             // Deductions are negative amounts, so the cap is negated to compare on the same side
             // of zero, giving -1250.
-            dblMaxAbzug *= -1;
+            dblMaxAbzug *= Utils.DblAbzugsNegativeFactor;
             LblAbzugMax.Text = dblMaxAbzug.ToString("C2");
 
             // When the lot is not taken over, no deduction is shown, only the marker, and Abzug

@@ -410,7 +410,7 @@ namespace AsBer.MGA
 			// stops at the first one found.
 			foreach (var mga in sm.LstLeistungserklaerungen.SelectMany(y => y.LstMischgutanalysen))
 			{
-				if (mga.Raumdichte < 1000)
+				if (mga.Raumdichte < Utils.MinRaumdichte_kg_pro_m3)
 				{
 					calculationOk = false;
 					break;

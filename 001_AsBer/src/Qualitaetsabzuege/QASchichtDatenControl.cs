@@ -450,7 +450,7 @@ namespace AsBer.Qualitaetsabzuege
                 abzuegeKalkuliert = Math.Round(bk.Prueflosflaeche * (double)sm.Einheitspreis * abzugRVS, 2, MidpointRounding.AwayFromZero);
                 // The limit is negated so it shares the sign of the deduction sums it is compared
                 // with.
-                abzuegeKalkuliert *= (-1);
+                abzuegeKalkuliert *= Helpers.Utils.DblAbzugsNegativeFactor;
                 tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzuegeKalkuliert), System.Drawing.ContentAlignment.MiddleRight), 7, tlpMain.RowCount - 1);
                 // Deduction sums are compared as negative amounts here, so Max keeps whichever is
                 // nearer zero. This caps the sum at the limit: a sum of -700 against a limit of

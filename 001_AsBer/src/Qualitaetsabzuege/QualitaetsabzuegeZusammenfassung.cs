@@ -58,7 +58,7 @@ namespace AsBer.Qualitaetsabzuege
                 // division by 100 here. Example: area 500, unit price 12.40, cap 3 % gives 186.00,
                 // applied as -186.00.
                 double maxAbzug = Math.Round(boh.Prueflosflaeche * (double)sm.Einheitspreis * (sm.MaxMischgutAbzug ?? deckelungSchicht) / 100, 2, MidpointRounding.AwayFromZero);
-                maxAbzug *= -1;
+                maxAbzug *= Utils.DblAbzugsNegativeFactor;
 
                 // Deductions are negative, so Math.Max picks the smaller deduction, limiting each
                 // core to its cap.
@@ -91,7 +91,7 @@ namespace AsBer.Qualitaetsabzuege
                     // by its own area. Example: areas 400 and 600, unit price 10, 5 % gives a cap
                     // of -500.00 for each.
                     double maxAbzug = Math.Round(mgSumPruefflache * (double)sm.Einheitspreis * prozent, 2, MidpointRounding.AwayFromZero);
-                    maxAbzug *= -1;
+                    maxAbzug *= Utils.DblAbzugsNegativeFactor;
 
                     abzugMischgut += Math.Max(abzugTemp, maxAbzug);
                 }
@@ -147,7 +147,7 @@ namespace AsBer.Qualitaetsabzuege
             // The project cap is a percentage of layer area times unit price, made negative to
             // match the deductions.
             double abzug = sm.Flaeche * (double)sm.Einheitspreis * anforderungControl.Abzug / 100;
-            abzug *= -1;
+            abzug *= Utils.DblAbzugsNegativeFactor;
             qaGesamtControl.AbzugMax = abzug;
         }
 

@@ -53,7 +53,7 @@ namespace AsBer.Schichtdicke
             // negative amounts. Example: 500 m² × 20.00 per m² × 10 % gives 1000, shown as -1000.
             var abzugMax = BK.Prueflosflaeche * Einheitspreis * (dblMaxAbzug / 100);
 
-            abzugMax *= -1;
+            abzugMax *= Helpers.Utils.DblAbzugsNegativeFactor;
 
             LblAbzugMax.Text = abzugMax.ToString("C2");
 

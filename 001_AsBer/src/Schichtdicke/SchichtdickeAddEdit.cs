@@ -383,7 +383,7 @@ namespace AsBer.Schichtdicke
             {
                 // Core densities below 1000 kg/m³ are rejected, which points to a density not
                 // calculated to 100%. The first such core stops the check.
-                if (bkm.Raumdichte < 1000)
+                if (bkm.Raumdichte < Utils.MinRaumdichte_kg_pro_m3)
                 {
                     result = false;
                     break;

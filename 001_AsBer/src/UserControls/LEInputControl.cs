@@ -432,7 +432,7 @@ namespace AsBer.UserControls
               // Percentage factor on lot area times unit price. For example, area 1000, price 10
               // and factor 5 give 1000 * 10 * 0.05 = 500, stored as -500.
               abzug = data.MGA.Prueflosflaeche * EinheitsPreis * (abzFaktor / 100);
-              abzug *= -1;
+              abzug *= Utils.DblAbzugsNegativeFactor;
               data.MGA.AbzugBindemittelgehalt = abzug;
               data.AbzugInfo = new LEAbzugInfoData()
               {
@@ -455,7 +455,7 @@ namespace AsBer.UserControls
             // gap 1.5 gives 2.25; with area 100, price 8 and factor 0.5 that is 900, stored as
             // -900.
             abzug = Math.Round(Math.Pow(diff_P, 2), 3, MidpointRounding.AwayFromZero) * data.MGA.Prueflosflaeche * EinheitsPreis * abzugsFaktor1.Value;
-            abzug *= -1;
+            abzug *= Utils.DblAbzugsNegativeFactor;
             data.MGA.AbzugSiebdurchgang0063 = abzug;
             data.AbzugInfo = new LEAbzugInfoData()
             {
@@ -475,7 +475,7 @@ namespace AsBer.UserControls
               diff_P = dblIST - dblSollwertMax;
 
             abzug = Math.Round(Math.Pow(diff_P, 2), 3, MidpointRounding.AwayFromZero) * data.MGA.Prueflosflaeche * EinheitsPreis * abzugsFaktor1.Value;
-            abzug *= -1;
+            abzug *= Utils.DblAbzugsNegativeFactor;
             data.MGA.AbzugSiebdurchgang2 = abzug;
             data.AbzugInfo = new LEAbzugInfoData()
             {
@@ -503,7 +503,7 @@ namespace AsBer.UserControls
             if (abzug < abzugMin)
               abzug = abzugMin;
             
-            abzug *= -1;
+            abzug *= Utils.DblAbzugsNegativeFactor;
             data.MGA.AbzugSiebdurchgangGrobsieb = abzug;
             data.AbzugInfo = new LEAbzugInfoData()
             {

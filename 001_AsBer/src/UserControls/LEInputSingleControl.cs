@@ -344,7 +344,7 @@ namespace AsBer.UserControls {
                         // 2.0, Ist 2.5 gives 0.5² = 0.25; with area 1000, price 10 and factor 1
                         // this is 2500, stored as -2500.
                         dblRes = Math.Round(Math.Pow(dblDiff, 2), 3, MidpointRounding.AwayFromZero) * data.MGA.Prueflosflaeche * EinheitsPreis * abzugsFaktor1.Value;
-                        dblRes *= -1;
+                        dblRes *= Utils.DblAbzugsNegativeFactor;
                         data.MGA.AbzugSpurbildung = dblRes;
                         data.AbzugInfo = new LEAbzugInfoData {
                             Abzug = dblRes,
@@ -407,7 +407,7 @@ namespace AsBer.UserControls {
                             // 1000, unit price 10, factor 3 gives 1000 * 10 * 0.03 = 300, stored
                             // as -300.
                             dblRes = data.MGA.Prueflosflaeche * EinheitsPreis * (dblFactor / 100d);
-                            dblRes *= -1;
+                            dblRes *= Utils.DblAbzugsNegativeFactor;
                             data.MGA.AbzugPSV = dblRes;
                             data.AbzugInfo = new LEAbzugInfoData {
                                 Abzug = dblRes,
@@ -433,7 +433,7 @@ namespace AsBer.UserControls {
                         if (dblRes < dblMinFactor) {
                             dblRes = dblMinFactor;
                         }
-                        dblRes *= -1;
+                        dblRes *= Utils.DblAbzugsNegativeFactor;
                         data.MGA.AbzugKalkhydrat = dblRes;
                         data.AbzugInfo = new LEAbzugInfoData {
                             Abzug = dblRes,

@@ -245,7 +245,7 @@ namespace AsBer.UserControls
                     var dblAbzug = Math.Round(Einheitspreis * (double)data.SpinEditorBreite.Value * Math.Pow(diff, 2) * dblAbzugsFaktor, 2, MidpointRounding.AwayFromZero);
                     // Deductions are kept negative. SetSEColor tests for < 0, and the sum adds
                     // them up as negative amounts.
-                    dblAbzug *= -1;
+                    dblAbzug *= Utils.DblAbzugsNegativeFactor;
                     data.Abzug = dblAbzug;
                     data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData
                     {

@@ -89,9 +89,9 @@ namespace AsBer.UserControls
 
         internal int AddNewSchicht()
         {
-            if (lstSchichtControls.Count == 5)
+            if (lstSchichtControls.Count == Helpers.Utils.MaxNumSchichten)
             {
-                return 5;
+                return Helpers.Utils.MaxNumSchichten;
             }
 
             bool isFirstControl = lstSchichtControls.Count == 0;

@@ -237,7 +237,7 @@ namespace AsBer.UserControls.Schichtdicke
             {
                 double diffP = Math.Round(dblSollwert - value, 1, MidpointRounding.AwayFromZero);
                 double abzug = Math.Round(Math.Round(Math.Pow(diffP, 2), 3, MidpointRounding.AwayFromZero) * data.BK.Prueflosflaeche * dblEinheitspreis * dblAbzugsFaktor, 2, MidpointRounding.AwayFromZero);
-                abzug *= -1;
+                abzug *= Utils.DblAbzugsNegativeFactor;
 
                 data.BK.AbzugSchichtdicke = abzug;
                 data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData()

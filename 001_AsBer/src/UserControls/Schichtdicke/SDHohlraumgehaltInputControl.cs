@@ -233,7 +233,7 @@ namespace AsBer.UserControls.Schichtdicke
                 abzug = Math.Max(data.BK.Prueflosflaeche * EinheitsPreis * (dblMindestAbzug / 100.0), abzug);
                 // Deductions are stored negative; SetSEColor treats a value below zero as a
                 // deduction and SetSumAbzuege adds these up as a negative total.
-                abzug *= -1; // immer negativ anzeigen
+                abzug *= Utils.DblAbzugsNegativeFactor; // immer negativ anzeigen
 
                 data.BK.AbzugHohlraumgehalt = (double?)abzug;
                 data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData

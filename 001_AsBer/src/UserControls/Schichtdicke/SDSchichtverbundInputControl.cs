@@ -241,7 +241,7 @@ namespace AsBer.UserControls.Schichtdicke
 
                 // Deductions are stored and shown as negative amounts, so the sum in SetSumAbzuege
                 // is negative as well.
-                abzug *= -1;
+                abzug *= Utils.DblAbzugsNegativeFactor;
 
                 data.BK.AbzugSchichtverbund = abzug;
 

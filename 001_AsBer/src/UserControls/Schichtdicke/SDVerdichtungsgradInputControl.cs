@@ -161,7 +161,7 @@ namespace AsBer.UserControls.Schichtdicke
                 // the deduction grow with the square of the shortfall.
                 var abz = Math.Round(Math.Round(Math.Pow(diff_P, 2), 3, MidpointRounding.AwayFromZero) * data.BK.Prueflosflaeche * EinheitsPreis * dblAbzugsFaktor, 2, MidpointRounding.AwayFromZero);
                 // Deductions are kept negative, so the sum and its currency text are negative too.
-                abz *= -1;
+                abz *= Utils.DblAbzugsNegativeFactor;
                 data.BK.AbzugVerdichtungsgrad = abz;
 
                 data.AbzugInfo = new AsBer.MGA.LEAbzugInfoData()
