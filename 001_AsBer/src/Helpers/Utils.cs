@@ -209,8 +209,7 @@ namespace AsBer.Helpers
         /// </summary>
         internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg) GetMischgutAbzugVerguetung(SchichtModel sm, double dblMaxVerguetungMehrverbrauch)
         {
-            List<BohrkernModel> lstData = sm.LstBohrkerne;
-            (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, _, _, _, _, _, _) = GetMischgutAbzug((double)sm.Einheitspreis, dblMaxVerguetungMehrverbrauch, lstData);
+            (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, _, _, _, _, _, _) = GetMischgutAbzug((double)sm.Einheitspreis, dblMaxVerguetungMehrverbrauch, sm.LstBohrkerne);
             return (abzugVerguetung, abzugVerguetungQM, abzugVerguetungTonnen, mischgutgewichtDB_kg);
         }
 

@@ -230,11 +230,11 @@ namespace AsBer.UserControls
             {
                 return new HerkunftWerte()
                 {
-                    SollwertUnterGrenze = (Double)SollwertUnterGrenze,
-                    SollwertOberGrenze = (Double)SollwertOberGrenze,
-                    KeineUebernahmeOberGrenze = (Double)KeineUebernahmeOberGrenze,
-                    Abzugsfaktor1 = (Double)Abzugsfaktor,
-                    MindestAbzugfaktor = (Double)MindestAbzugsfaktor,
+                    SollwertUnterGrenze = SollwertUnterGrenze,
+                    SollwertOberGrenze = SollwertOberGrenze,
+                    KeineUebernahmeOberGrenze = KeineUebernahmeOberGrenze,
+                    Abzugsfaktor1 = Abzugsfaktor,
+                    MindestAbzugfaktor = MindestAbzugsfaktor,
                     HRGQualitaetsabzugUnterschreitung = QualitaetsAbzugUnterschreitung,
                     KeineUebernahmeUnterGrenze = KeineUebernahmeUnterGrenze
                 };

@@ -56,7 +56,7 @@ namespace AsBer.UserControls
                 tbBeschreibung.Dock = DockStyle.Fill;
 
                 //Add SpinEditor for amount of this data entry
-                var seBetrag = Helpers.Utils.GetSpinEditor(2, 1000000000, (decimal)0.0m, 90);
+                var seBetrag = Helpers.Utils.GetSpinEditor(2, 1000000000, 0.0m, 90);
 
                 seBetrag.Increment = 1;
                 seBetrag.Value = (decimal)modSDCustomAbzug.Abzug;
@@ -141,7 +141,7 @@ namespace AsBer.UserControls
                     tbBeschreibung.Dock = DockStyle.Fill;
 
                     //Add SpinEditor for amount of this data entry
-                    var seBetrag = Helpers.Utils.GetSpinEditor(2, 1000000000, (decimal)0.0m, 90);
+                    var seBetrag = Helpers.Utils.GetSpinEditor(2, 1000000000, 0.0m, 90);
 
                     seBetrag.Increment = 1;
                     seBetrag.Value = 0m;

@@ -126,7 +126,7 @@ namespace AsBer.ZuordnungTP
             this.LstNewBK = new System.Collections.Generic.List<(string name, float fläche)>();
             foreach (GridViewRowInfo dr in this.gvBK.Rows)
             {
-                this.LstNewBK.Add((((string)dr.Cells[0].Value).ToString(), (float)dr.Cells[1].Value));
+                this.LstNewBK.Add(((string)dr.Cells[0].Value, (float)dr.Cells[1].Value));
             }
         }
 

@@ -80,10 +80,9 @@ namespace AsBer.ZuordnungTP
             {
                 if (bkEinFrm.ShowDialog() == System.Windows.Forms.DialogResult.OK)
                 {
-                    var handler = EingrenzungChanged;
                     // Listeners get the new cores only when the dialog closes with OK; on cancel
                     // nothing is raised.
-                    handler?.Invoke(this, new EingrenzungChangedEventArgs(bkEinFrm.LstNewBK));
+                    EingrenzungChanged?.Invoke(this, new EingrenzungChangedEventArgs(bkEinFrm.LstNewBK));
                 }
             }
         }

@@ -61,8 +61,7 @@ namespace ZenmeVia.Helpers
 		private static bool IsOnScreen(Point formLocation)
 		{
 			// Check if the application has been saved off screen
-			Screen[] screens = Screen.AllScreens;
-			foreach (Screen screen in screens)
+			foreach (Screen screen in Screen.AllScreens)
 			{
 				if (screen.WorkingArea.Contains(formLocation))
 				{

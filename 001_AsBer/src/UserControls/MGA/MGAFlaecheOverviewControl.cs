@@ -124,7 +124,7 @@ namespace AsBer.UserControls.MGA
             tlp.RowStyles.Add(new RowStyle(SizeType.Absolute, 30));
             // RowCount++ yields the old count, so the controls below go into RowCount - 1, which
             // is the new row.
-            int currentRow = tlp.RowCount++;
+            tlp.RowCount++;
             int nummerMGA = mga.Nummer;
 
             var lbl = Utils.GetLabel(nummerMGA.ToString(), System.Drawing.ContentAlignment.MiddleCenter);

@@ -173,7 +173,7 @@ namespace AsBer.UserControls.Schichtdicke
 
         private void CalcAbzug(SDHohlraumgehaltInputData data)
         {
-            var value = (double)(double)data.SpinEditorIstWert.Value;
+            var value = (double)data.SpinEditorIstWert.Value;
             // The flag is cleared on every pass so a core that moves back into range loses an
             // earlier rejection.
             data.BK.KeineUebernahmeHohlraumgehalt = false;
@@ -302,13 +302,13 @@ namespace AsBer.UserControls.Schichtdicke
 
         private void SetSEColor(RadSpinEditorEnhanced se)
         {
-            if ((double)(double)se.Value >= dblSollwertMin)
+            if ((double)se.Value >= dblSollwertMin)
             {
                 se.BackColor = Utils.ColorOK; // normal
                 return;
             }
 
-            if ((double)(double)se.Value >= dblKeineUebernahmeOberGrenze && (double)(double)se.Value < dblSollwertMin)
+            if ((double)se.Value >= dblKeineUebernahmeOberGrenze && (double)se.Value < dblSollwertMin)
             {
                 se.BackColor = Utils.ColorAbzug; // Abzug
                 return;

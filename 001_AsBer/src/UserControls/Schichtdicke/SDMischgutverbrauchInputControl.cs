@@ -170,9 +170,7 @@ namespace AsBer.UserControls.Schichtdicke
                 tlpMain.Controls.Add(lblVerbrauchTonnen, 2, tlpMain.RowCount - 1);
                 tlpMain.Controls.Add(lblVerbrauchM2, 3, tlpMain.RowCount - 1);
 
-                double raumdichteMW = item.MWMGARaumdichte;
-
-                var data = new SDMischgutverbrauchData() { LblEIst = lblEIst, LblESoll = lblESoll, LblVerbrauchTonnen = lblVerbrauchTonnen, LblVerbrauchM2 = lblVerbrauchM2, BK = item, RaumdichteMW = raumdichteMW };
+                var data = new SDMischgutverbrauchData() { LblEIst = lblEIst, LblESoll = lblESoll, LblVerbrauchTonnen = lblVerbrauchTonnen, LblVerbrauchM2 = lblVerbrauchM2, BK = item, RaumdichteMW = item.MWMGARaumdichte };
 
                 lstData.Add(data);
             }
