@@ -84,13 +84,13 @@ namespace ZenmeVia
 			// Setting the text below raises TextChanged again; the flag stops that recursion.
 			if (!this.bCallEventhandler) return;
 			this.bCallEventhandler = false;
-			var dataitem = this.Items.Where(x => ((RadCheckedListDataItem)x).Checked).Count();
-			this.CheckedDropDownListElement.AutoCompleteEditableAreaElement.AutoCompleteTextBox.Text = $"{dataitem} {this.TextBoxText}";
+			var checkedCount = this.Items.Where(x => ((RadCheckedListDataItem)x).Checked).Count();
+			this.CheckedDropDownListElement.AutoCompleteEditableAreaElement.AutoCompleteTextBox.Text = $"{checkedCount} {this.TextBoxText}";
 			if (this.FormatTextBoxWithColors)
 			{
 				// Zero checked items use the "none" colours, any other count the "checked"
 				// colours.
-				if (dataitem == 0)
+				if (checkedCount == 0)
 				{
 					this.CheckedDropDownListElement.AutoCompleteEditableAreaElement.AutoCompleteTextBox.BackColor = this.ColorNoItemsCheckedBack;
 					this.CheckedDropDownListElement.AutoCompleteEditableAreaElement.AutoCompleteTextBox.ForeColor = this.ColorNoItemsCheckedText;

@@ -207,16 +207,16 @@ namespace AsBer.Helpers
         /// <summary>
         /// Bietet die Möglichkeit zur Berechnung der maximalen Vergütung.
         /// </summary>
-        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg) GetMischgutAbzugVerguetung(SchichtModel sm, double dblMaxVerguetungMehrverbrauch)
+        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double anteilMehrverbrauch) GetMischgutAbzugVerguetung(SchichtModel sm, double dblMaxVerguetungMehrverbrauch)
         {
-            (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, _, _, _, _, _, _) = GetMischgutAbzug((double)sm.Einheitspreis, dblMaxVerguetungMehrverbrauch, sm.LstBohrkerne);
-            return (abzugVerguetung, abzugVerguetungQM, abzugVerguetungTonnen, mischgutgewichtDB_kg);
+            (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double anteilMehrverbrauch, _, _, _, _, _, _) = GetMischgutAbzug((double)sm.Einheitspreis, dblMaxVerguetungMehrverbrauch, sm.LstBohrkerne);
+            return (abzugVerguetung, abzugVerguetungQM, abzugVerguetungTonnen, anteilMehrverbrauch);
         }
 
         /// <summary>
         /// Bietet die Möglichkeit zur Berechnung der maximalen Vergütung.
         /// </summary>
-        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, double sumeSoll, double sumeSollQM, double sumeIst, double sumeIstQM, double mehrverbrauchTonnen, double mehrverbrauchQM) GetMischgutAbzugVerguetung(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<AsBer.Schichtdicke.SDMischgutverbrauchData> lstSDMGData)
+        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double anteilMehrverbrauch, double sumeSoll, double sumeSollQM, double sumeIst, double sumeIstQM, double mehrverbrauchTonnen, double mehrverbrauchQM) GetMischgutAbzugVerguetung(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<AsBer.Schichtdicke.SDMischgutverbrauchData> lstSDMGData)
         {
             // This reduces the thickness data to its cores, so both overloads share one
             // calculation.
@@ -227,7 +227,7 @@ namespace AsBer.Helpers
         /// <summary>
         /// Bietet die Möglichkeit zur Berechnung der maximalen Vergütung.
         /// </summary>
-        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double mischgutgewichtDB_kg, double sumeSoll, double sumeSollQM, double sumeIst, double sumeIstQM, double mehrverbrauchTonnen, double mehrverbrauchQM) GetMischgutAbzug(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<BohrkernModel> lstData)
+        internal static (double abzugVerguetung, double abzugVerguetungQM, double abzugVerguetungTonnen, double anteilMehrverbrauch, double sumeSoll, double sumeSollQM, double sumeIst, double sumeIstQM, double mehrverbrauchTonnen, double mehrverbrauchQM) GetMischgutAbzug(double einheitspreis, double dblMaxVerguetungMehrverbrauch, List<BohrkernModel> lstData)
         {
             // Only cores not marked KeineUebernahme and with a value count toward each sum. Every
             // sum is rounded to 2 places with AwayFromZero, so 0.125 becomes 0.13 rather than
@@ -238,7 +238,7 @@ namespace AsBer.Helpers
             double Deckungsflaeche = Math.Round((double)lstData.Where(x => !x.KeineUebernahme).Sum(x => x.Prueflosflaeche), 2, MidpointRounding.AwayFromZero);
             double TonnageIM = Math.Round(lstData.Where(x => !x.KeineUebernahme && x.MischgutverbrauchE_I.HasValue).Sum(x => (double)x.MischgutverbrauchE_I), 2, MidpointRounding.AwayFromZero);
             // TonnageM2 adds the MischgutverbrauchM2 sum on top of Deckungsflaeche. The difference
-            // in line 221 therefore comes out equal to that sum, up to rounding.
+            // IMAbzug below therefore comes out equal to that sum, up to rounding.
             double TonnageM2 = Math.Round(Deckungsflaeche + lstData.Where(x => !x.KeineUebernahme && x.MischgutverbrauchM2.HasValue).Sum(x => (double)x.MischgutverbrauchM2), 2, MidpointRounding.AwayFromZero);
             // The ceiling scales with the BK tonnage. For example, TonnageBK 100 with a factor of
             // 0.03 gives a MaxToleranzBK of 3.00.
@@ -262,9 +262,9 @@ namespace AsBer.Helpers
             // This is a ratio and is not rounded, unlike the other values. With TonnageIM at 0,
             // the double division yields infinity or NaN instead of throwing. For example, 1 -
             // 100/104 is about 0.0385, which is then capped at the factor.
-            double MischgutgewichtDB_kg = Math.Min(1 - (TonnageBK / TonnageIM), dblMaxVerguetungMehrverbrauch);
+            double AnteilMehrverbrauch = Math.Min(1 - (TonnageBK / TonnageIM), dblMaxVerguetungMehrverbrauch);
 
-            return (Verguetung, IMAbzug, BKAbzug, MischgutgewichtDB_kg, TonnageBK, Deckungsflaeche, TonnageIM, TonnageM2, MaxToleranzBK, MaxToleranzIM);
+            return (Verguetung, IMAbzug, BKAbzug, AnteilMehrverbrauch, TonnageBK, Deckungsflaeche, TonnageIM, TonnageM2, MaxToleranzBK, MaxToleranzIM);
         }
 
         /// <summary>

@@ -38,15 +38,15 @@ namespace AsBer.MGA
 
         internal void SetAbzug()
         {
-            double dlbSum = 0;
+            double dblSum = 0;
             // A property without a deduction counts as zero, so an all-null model sums to 0.
-            dlbSum += MGA.AbzugBindemittelgehalt.HasValue ? MGA.AbzugBindemittelgehalt.Value : 0;
-            dlbSum += MGA.AbzugSiebdurchgang0063.HasValue ? MGA.AbzugSiebdurchgang0063.Value : 0;
-            dlbSum += MGA.AbzugSiebdurchgang2.HasValue ? MGA.AbzugSiebdurchgang2.Value : 0;
-            dlbSum += MGA.AbzugSiebdurchgangGrobsieb.HasValue ? MGA.AbzugSiebdurchgangGrobsieb.Value : 0;
-            dlbSum += MGA.AbzugSpurbildung.HasValue ? MGA.AbzugSpurbildung.Value : 0;
-            dlbSum += MGA.AbzugKalkhydrat.HasValue ? MGA.AbzugKalkhydrat.Value : 0;
-            dlbSum += MGA.AbzugPSV.HasValue ? MGA.AbzugPSV.Value : 0;
+            dblSum += MGA.AbzugBindemittelgehalt.HasValue ? MGA.AbzugBindemittelgehalt.Value : 0;
+            dblSum += MGA.AbzugSiebdurchgang0063.HasValue ? MGA.AbzugSiebdurchgang0063.Value : 0;
+            dblSum += MGA.AbzugSiebdurchgang2.HasValue ? MGA.AbzugSiebdurchgang2.Value : 0;
+            dblSum += MGA.AbzugSiebdurchgangGrobsieb.HasValue ? MGA.AbzugSiebdurchgangGrobsieb.Value : 0;
+            dblSum += MGA.AbzugSpurbildung.HasValue ? MGA.AbzugSpurbildung.Value : 0;
+            dblSum += MGA.AbzugKalkhydrat.HasValue ? MGA.AbzugKalkhydrat.Value : 0;
+            dblSum += MGA.AbzugPSV.HasValue ? MGA.AbzugPSV.Value : 0;
 
             // Cap in currency, e.g. area 1000 × price 12.50 × (10 / 100) = 1250.
             double dblMaxAbzug = MGA.Prueflosflaeche * Einheitspreis * (this.dblMaxAbzug / 100);
@@ -66,11 +66,11 @@ namespace AsBer.MGA
                 return;
             }
 
-            LblAbzugSum.Text = dlbSum.ToString("C2");
+            LblAbzugSum.Text = dblSum.ToString("C2");
             LblAbzugSum.BackColor = Color.White;
             // Max of two negatives keeps the smaller deduction, e.g. sum -1800 against cap -1250
             // gives -1250.
-            Abzug = Math.Max(dlbSum, dblMaxAbzug);
+            Abzug = Math.Max(dblSum, dblMaxAbzug);
             LblAbzugVerrechenbar.Text = Abzug.ToString("C2");
             LblAbzugVerrechenbar.BackColor = Color.White;
         }

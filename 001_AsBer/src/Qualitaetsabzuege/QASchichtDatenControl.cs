@@ -360,9 +360,9 @@ namespace AsBer.Qualitaetsabzuege
 
                 tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(bk.Bezeichnung ?? "", System.Drawing.ContentAlignment.MiddleCenter), 0, tlpMain.RowCount - 1);
                 tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:N2}", bk.Prueflosflaeche), System.Drawing.ContentAlignment.MiddleCenter), 1, tlpMain.RowCount - 1);
-                var tr = 0D;
-                var abzuegeKalkuliert = 0D;
-                var AbzugSchichtdicke = 0D;
+                var summeZeile = 0D;
+                var maxAbzug = 0D;
+                var abzugZelle = 0D;
                 // A "k.Ü." cell shows a marker and leaves the amount at 0, so it is left out of
                 // the row sum.
                 if (bk.KeineUebernahmeSchichtdicke)
@@ -374,18 +374,18 @@ namespace AsBer.Qualitaetsabzuege
                 }
                 else if (bk.AbzugSchichtdicke.HasValue)
                 {
-                    AbzugSchichtdicke = bk.AbzugSchichtdicke.Value;
-                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", AbzugSchichtdicke), System.Drawing.ContentAlignment.MiddleRight), 2, tlpMain.RowCount - 1);
+                    abzugZelle = bk.AbzugSchichtdicke.Value;
+                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzugZelle), System.Drawing.ContentAlignment.MiddleRight), 2, tlpMain.RowCount - 1);
                 }
                 else
                 {
                     tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel("-", System.Drawing.ContentAlignment.MiddleCenter), 2, tlpMain.RowCount - 1);
                 }
-                tr += AbzugSchichtdicke;
+                summeZeile += abzugZelle;
 
                 // The variable is reused for each deduction type. Resetting it means a "k.Ü." or
-                // missing value adds 0 to tr instead of repeating the previous amount.
-                AbzugSchichtdicke = 0D;
+                // missing value adds 0 to summeZeile instead of repeating the previous amount.
+                abzugZelle = 0D;
                 if (bk.KeineUebernahmeVerdichtungsgrad)
                 {
                     var l = AsBer.Helpers.Utils.GetLabel("k.Ü.!", System.Drawing.ContentAlignment.MiddleCenter);
@@ -395,16 +395,16 @@ namespace AsBer.Qualitaetsabzuege
                 }
                 else if (bk.AbzugVerdichtungsgrad.HasValue)
                 {
-                    AbzugSchichtdicke = bk.AbzugVerdichtungsgrad.Value;
-                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", AbzugSchichtdicke), System.Drawing.ContentAlignment.MiddleRight), 3, tlpMain.RowCount - 1);
+                    abzugZelle = bk.AbzugVerdichtungsgrad.Value;
+                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzugZelle), System.Drawing.ContentAlignment.MiddleRight), 3, tlpMain.RowCount - 1);
                 }
                 else
                 {
                     tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel("-", System.Drawing.ContentAlignment.MiddleCenter), 3, tlpMain.RowCount - 1);
                 }
-                tr += AbzugSchichtdicke;
+                summeZeile += abzugZelle;
 
-                AbzugSchichtdicke = 0D;
+                abzugZelle = 0D;
                 if (bk.KeineUebernahmeHohlraumgehalt)
                 {
                     var l = AsBer.Helpers.Utils.GetLabel("k.Ü.!", System.Drawing.ContentAlignment.MiddleCenter);
@@ -414,16 +414,16 @@ namespace AsBer.Qualitaetsabzuege
                 }
                 else if (bk.AbzugHohlraumgehalt.HasValue)
                 {
-                    AbzugSchichtdicke = bk.AbzugHohlraumgehalt.Value;
-                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", AbzugSchichtdicke), System.Drawing.ContentAlignment.MiddleRight), 4, tlpMain.RowCount - 1);
+                    abzugZelle = bk.AbzugHohlraumgehalt.Value;
+                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzugZelle), System.Drawing.ContentAlignment.MiddleRight), 4, tlpMain.RowCount - 1);
                 }
                 else
                 {
                     tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel("-", System.Drawing.ContentAlignment.MiddleCenter), 4, tlpMain.RowCount - 1);
                 }
-                tr += AbzugSchichtdicke;
+                summeZeile += abzugZelle;
 
-                AbzugSchichtdicke = 0D;
+                abzugZelle = 0D;
                 if (bk.KeineUebernahmeSchichtverbund)
                 {
                     var l = AsBer.Helpers.Utils.GetLabel("k.Ü.!", System.Drawing.ContentAlignment.MiddleCenter);
@@ -433,29 +433,29 @@ namespace AsBer.Qualitaetsabzuege
                 }
                 else if (bk.AbzugSchichtverbund.HasValue)
                 {
-                    AbzugSchichtdicke = bk.AbzugSchichtverbund.Value;
-                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", AbzugSchichtdicke), System.Drawing.ContentAlignment.MiddleRight), 5, tlpMain.RowCount - 1);
+                    abzugZelle = bk.AbzugSchichtverbund.Value;
+                    tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzugZelle), System.Drawing.ContentAlignment.MiddleRight), 5, tlpMain.RowCount - 1);
                 }
                 else
                 {
                     tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel("-", System.Drawing.ContentAlignment.MiddleCenter), 5, tlpMain.RowCount - 1);
                 }
-                tr += AbzugSchichtdicke;
-                tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", tr), System.Drawing.ContentAlignment.MiddleRight), 6, tlpMain.RowCount - 1);
+                summeZeile += abzugZelle;
+                tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", summeZeile), System.Drawing.ContentAlignment.MiddleRight), 6, tlpMain.RowCount - 1);
                 // The layer's own percentage overrides the passed default, and either one becomes
                 // a fraction: 5 becomes 0.05.
                 var abzugRVS = sm.MaxMischgutAbzug.HasValue ? sm.MaxMischgutAbzug.Value / 100D : maxAbzugRVS / 100D;
                 // The limit is rounded to cents with halves away from zero: 1000 m² × 10 × 0.05
                 // gives 500, and 0.125 would become 0.13.
-                abzuegeKalkuliert = Math.Round(bk.Prueflosflaeche * (double)sm.Einheitspreis * abzugRVS, 2, MidpointRounding.AwayFromZero);
+                maxAbzug = Math.Round(bk.Prueflosflaeche * (double)sm.Einheitspreis * abzugRVS, 2, MidpointRounding.AwayFromZero);
                 // The limit is negated so it shares the sign of the deduction sums it is compared
                 // with.
-                abzuegeKalkuliert *= Helpers.Utils.DblAbzugsNegativeFactor;
-                tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzuegeKalkuliert), System.Drawing.ContentAlignment.MiddleRight), 7, tlpMain.RowCount - 1);
+                maxAbzug *= Helpers.Utils.DblAbzugsNegativeFactor;
+                tlpMain.Controls.Add(AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", maxAbzug), System.Drawing.ContentAlignment.MiddleRight), 7, tlpMain.RowCount - 1);
                 // Deduction sums are compared as negative amounts here, so Max keeps whichever is
                 // nearer zero. This caps the sum at the limit: a sum of -700 against a limit of
                 // -500 bills -500.
-                var abzug = Math.Max(abzuegeKalkuliert, tr);
+                var abzug = Math.Max(maxAbzug, summeZeile);
                 var lblAbzug = AsBer.Helpers.Utils.GetLabel(string.Format("{0:C2}", abzug), System.Drawing.ContentAlignment.MiddleRight);
                 lblAbzug.Font = AsBer.Helpers.Utils.FontBold825;
                 tlpMain.Controls.Add(lblAbzug, 8, tlpMain.RowCount - 1);

@@ -235,7 +235,7 @@ namespace AsBer.Qualitaetsabzuege
             this.MinimumSize = new System.Drawing.Size(1024, 768);
             this.Name = "QualitaetsabzuegeZusammenfassung";
             this.Text = "SchichtdickeAddEdit";
-            this.FormClosing += new System.Windows.Forms.FormClosingEventHandler(this.SchichtdickeAddEdit_FormClosing);
+            this.FormClosing += new System.Windows.Forms.FormClosingEventHandler(this.QualitaetsabzuegeZusammenfassung_FormClosing);
             this.Load += new System.EventHandler(this.QualitaetsabzuegeZusammenfassung_Load);
             this.Controls.SetChildIndex(this.btnOK, 0);
             this.Controls.SetChildIndex(this.btnCancel, 0);

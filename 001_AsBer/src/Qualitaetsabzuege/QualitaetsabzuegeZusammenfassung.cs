@@ -162,7 +162,7 @@ namespace AsBer.Qualitaetsabzuege
             anforderungControl.SaveData(bm, false);
         }
 
-        private void SchichtdickeAddEdit_FormClosing(object sender, FormClosingEventArgs e)
+        private void QualitaetsabzuegeZusammenfassung_FormClosing(object sender, FormClosingEventArgs e)
         {
             Properties.Settings.Default.QualitaetsabzuegeZusammenfassungFormSettings =
                 ObratorRadHelpers.SaveFormSize(this);

@@ -16,7 +16,7 @@ namespace AsBer.UserControls
         private void InitializeComponent()
         {
             this.tlp = new ZenmeVia.TableLayoutPanelEnhanced();
-            this.lblFoo = new Telerik.WinControls.UI.RadLabel();
+            this.lblHeaderSpacer = new Telerik.WinControls.UI.RadLabel();
             this.lblIST = new Telerik.WinControls.UI.RadLabel();
             this.lblGesamtflaeche = new Telerik.WinControls.UI.RadLabel();
             this.radLabel2 = new Telerik.WinControls.UI.RadLabel();
@@ -24,7 +24,7 @@ namespace AsBer.UserControls
             this.btnSelectAllMGA = new Telerik.WinControls.UI.RadButton();
             this.tlpData = new ZenmeVia.TableLayoutPanelEnhanced();
             this.tlp.SuspendLayout();
-            ((System.ComponentModel.ISupportInitialize)(this.lblFoo)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.lblHeaderSpacer)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.lblIST)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.lblGesamtflaeche)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.radLabel2)).BeginInit();
@@ -42,7 +42,7 @@ namespace AsBer.UserControls
             this.tlp.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140F));
             this.tlp.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 250F));
             this.tlp.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100F));
-            this.tlp.Controls.Add(this.lblFoo, 3, 0);
+            this.tlp.Controls.Add(this.lblHeaderSpacer, 3, 0);
             this.tlp.Controls.Add(this.lblIST, 0, 0);
             this.tlp.Controls.Add(this.lblGesamtflaeche, 1, 0);
             this.tlp.Controls.Add(this.radLabel2, 2, 0);
@@ -58,20 +58,20 @@ namespace AsBer.UserControls
             this.tlp.Size = new System.Drawing.Size(470, 80);
             this.tlp.TabIndex = 0;
             // 
-            // lblFoo
+            // lblHeaderSpacer
             // 
-            this.lblFoo.AutoSize = false;
-            this.lblFoo.BackColor = System.Drawing.Color.White;
-            this.lblFoo.Dock = System.Windows.Forms.DockStyle.Fill;
-            this.lblFoo.EnableTheming = false;
-            this.lblFoo.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
-            this.lblFoo.Location = new System.Drawing.Point(469, 1);
-            this.lblFoo.Margin = new System.Windows.Forms.Padding(0);
-            this.lblFoo.Name = "lblFoo";
-            this.tlp.SetRowSpan(this.lblFoo, 2);
-            this.lblFoo.Size = new System.Drawing.Size(1, 78);
-            this.lblFoo.TabIndex = 8;
-            this.lblFoo.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
+            this.lblHeaderSpacer.AutoSize = false;
+            this.lblHeaderSpacer.BackColor = System.Drawing.Color.White;
+            this.lblHeaderSpacer.Dock = System.Windows.Forms.DockStyle.Fill;
+            this.lblHeaderSpacer.EnableTheming = false;
+            this.lblHeaderSpacer.Font = new System.Drawing.Font("Segoe UI", 8.25F, System.Drawing.FontStyle.Bold);
+            this.lblHeaderSpacer.Location = new System.Drawing.Point(469, 1);
+            this.lblHeaderSpacer.Margin = new System.Windows.Forms.Padding(0);
+            this.lblHeaderSpacer.Name = "lblHeaderSpacer";
+            this.tlp.SetRowSpan(this.lblHeaderSpacer, 2);
+            this.lblHeaderSpacer.Size = new System.Drawing.Size(1, 78);
+            this.lblHeaderSpacer.TabIndex = 8;
+            this.lblHeaderSpacer.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter;
             // 
             // lblIST
             // 
@@ -169,7 +169,7 @@ namespace AsBer.UserControls
             this.Name = "BohrkernControl";
             this.Size = new System.Drawing.Size(470, 107);
             this.tlp.ResumeLayout(false);
-            ((System.ComponentModel.ISupportInitialize)(this.lblFoo)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.lblHeaderSpacer)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.lblIST)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.lblGesamtflaeche)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.radLabel2)).EndInit();
@@ -185,7 +185,7 @@ namespace AsBer.UserControls
         private Telerik.WinControls.UI.RadLabel radLabel2;
         private Telerik.WinControls.UI.RadButton btnPrueflosflaeche;
         private Telerik.WinControls.UI.RadButton btnSelectAllMGA;
-        private Telerik.WinControls.UI.RadLabel lblFoo;
+        private Telerik.WinControls.UI.RadLabel lblHeaderSpacer;
         private ZenmeVia.TableLayoutPanelEnhanced tlpData;
     }
 }

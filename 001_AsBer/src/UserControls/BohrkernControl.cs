@@ -240,12 +240,12 @@ namespace AsBer.UserControls
 
         internal bool BezeichnungOK()
         {
-            bool leer = lstBKData.Where(x => string.IsNullOrWhiteSpace(x.TextBoxBohrkernBezeichnung.Text)).Count() == 0;
+            bool keinerLeer = lstBKData.Where(x => string.IsNullOrWhiteSpace(x.TextBoxBohrkernBezeichnung.Text)).Count() == 0;
             // Distinct uses default string equality, so names that differ only in letter case
             // count as different.
-            bool gleich = lstBKData.Select(x => x.TextBoxBohrkernBezeichnung.Text).Distinct().Count() == this.lstBKData.Count;
+            bool alleVerschieden = lstBKData.Select(x => x.TextBoxBohrkernBezeichnung.Text).Distinct().Count() == this.lstBKData.Count;
 
-            return leer && gleich;
+            return keinerLeer && alleVerschieden;
         }
 
         internal bool ZuordnungOK()

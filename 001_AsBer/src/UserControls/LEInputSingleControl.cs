@@ -424,14 +424,14 @@ namespace AsBer.UserControls {
                         double dblDiff = dblSollwertMin - dblIst;
                         // Floor for the deduction, as a percentage of lot value. It is compared
                         // before negation, so the larger magnitude wins.
-                        double dblMinFactor = data.MGA.Prueflosflaeche * EinheitsPreis * (abzugsFaktorMin.Value / 100d);
+                        double dblMinAbzug = data.MGA.Prueflosflaeche * EinheitsPreis * (abzugsFaktorMin.Value / 100d);
 
                         // Example: min 1.0, Ist 0.8, area 1000, price 10, factor 2 gives 0.04 *
                         // 1000 * 10 * 2 = 800. With a minimum factor of 10 the floor is 1000, so
                         // -1000 is stored.
                         dblRes = Math.Round(Math.Pow(dblDiff, 2), 3, MidpointRounding.AwayFromZero) * data.MGA.Prueflosflaeche * EinheitsPreis * abzugsFaktor1.Value;
-                        if (dblRes < dblMinFactor) {
-                            dblRes = dblMinFactor;
+                        if (dblRes < dblMinAbzug) {
+                            dblRes = dblMinAbzug;
                         }
                         dblRes *= Utils.DblAbzugsNegativeFactor;
                         data.MGA.AbzugKalkhydrat = dblRes;

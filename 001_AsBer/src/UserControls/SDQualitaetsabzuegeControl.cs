@@ -75,16 +75,16 @@ namespace AsBer.UserControls
                 tlpMain.RowStyles.Add(new RowStyle(SizeType.Absolute, 30f));
                 tlpMain.RowCount++;
 
-                RadLabel SD        = Utils.GetLabel("",    ContentAlignment.MiddleRight);
-                RadLabel AbzugMax  = Utils.GetLabel("",    ContentAlignment.MiddleRight);
-                RadLabel AbzugFinx = Utils.GetLabel("",    ContentAlignment.MiddleRight);
+                RadLabel lblAbzugSum          = Utils.GetLabel("",    ContentAlignment.MiddleRight);
+                RadLabel lblAbzugMax          = Utils.GetLabel("",    ContentAlignment.MiddleRight);
+                RadLabel lblAbzugVerrechenbar = Utils.GetLabel("",    ContentAlignment.MiddleRight);
                 var sd = new AsBer.Schichtdicke.SDAbzugData
                          {
                              Einheitspreis      = Einheitspreis,
                              BK                 = bk,
-                             LblAbzugMax        = AbzugMax,
-                             LblAbzugSum        = SD,
-                             LblAbzugVerrechenbar = AbzugFinx,
+                             LblAbzugMax        = lblAbzugMax,
+                             LblAbzugSum        = lblAbzugSum,
+                             LblAbzugVerrechenbar = lblAbzugVerrechenbar,
                              MaxAbzug = dblMaxAbzug
                          };
                 // The labels start empty; this fills them before the row is shown.
@@ -92,9 +92,9 @@ namespace AsBer.UserControls
                 lstData.Add(sd);
 
                 // RowCount was just raised, so RowCount - 1 is the row added for this core.
-                tlpMain.Controls.Add(SD,        0, tlpMain.RowCount - 1);
-                tlpMain.Controls.Add(AbzugMax,  1, tlpMain.RowCount - 1);
-                tlpMain.Controls.Add(AbzugFinx, 2, tlpMain.RowCount - 1);
+                tlpMain.Controls.Add(lblAbzugSum,          0, tlpMain.RowCount - 1);
+                tlpMain.Controls.Add(lblAbzugMax,          1, tlpMain.RowCount - 1);
+                tlpMain.Controls.Add(lblAbzugVerrechenbar, 2, tlpMain.RowCount - 1);
             }
         }
 

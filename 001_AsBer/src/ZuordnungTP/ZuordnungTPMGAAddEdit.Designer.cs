@@ -249,8 +249,8 @@ namespace AsBer.ZuordnungTP
 			this.MinimumSize = new System.Drawing.Size(1024, 768);
 			this.Name = "ZuordnungTPMGAAddEdit";
 			this.Text = "MGAAddEdit";
-			this.FormClosing += new System.Windows.Forms.FormClosingEventHandler(this.ZuordnungCEAddEdit_FormClosing);
-			this.Load += new System.EventHandler(this.MGAAddEdit_Load);
+			this.FormClosing += new System.Windows.Forms.FormClosingEventHandler(this.ZuordnungTPMGAAddEdit_FormClosing);
+			this.Load += new System.EventHandler(this.ZuordnungTPMGAAddEdit_Load);
 			this.Controls.SetChildIndex(this.btnOK, 0);
 			this.Controls.SetChildIndex(this.btnCancel, 0);
 			this.Controls.SetChildIndex(this.pnlMain, 0);

@@ -61,7 +61,7 @@ namespace AsBer.ZuordnungTP
 
 		}
 
-		private void MGAAddEdit_Load(object sender, EventArgs e)
+		private void ZuordnungTPMGAAddEdit_Load(object sender, EventArgs e)
 		{
 			//load formsize
 			ObratorRadHelpers.LoadFormSize(Properties.Settings.Default.LEZuordnungFormSettings, this);
@@ -299,7 +299,7 @@ namespace AsBer.ZuordnungTP
 			ChangedSchichtModel = sm;
 		}
 
-		private void ZuordnungCEAddEdit_FormClosing(object sender, FormClosingEventArgs e)
+		private void ZuordnungTPMGAAddEdit_FormClosing(object sender, FormClosingEventArgs e)
 		{
 			//save formsize
 			Properties.Settings.Default.LEZuordnungFormSettings =

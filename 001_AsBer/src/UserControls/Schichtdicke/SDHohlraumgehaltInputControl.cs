@@ -340,9 +340,9 @@ namespace AsBer.UserControls.Schichtdicke
 
         internal void SaveData()
         {
-            foreach (var se in lstData)
+            foreach (var data in lstData)
             {
-                se.SaveData();
+                data.SaveData();
             }
         }
 

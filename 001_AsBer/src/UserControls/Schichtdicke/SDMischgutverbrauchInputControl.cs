@@ -255,7 +255,7 @@ namespace AsBer.UserControls.Schichtdicke
                     data.LblEIst.Text = data.BK.MischgutverbrauchE_I.Value.ToString("F2");
 
                     // The mean density is rounded to a whole number here, and the same r is used
-                    // at 526 so the m² value matches these tonnes.
+                    // below so the m² value matches these tonnes.
                     data.BK.MischgutverbrauchE_S = Math.Round(data.BK.Prueflosflaeche * SollschichtDicke * Math.Round(data.RaumdichteMW, 0, MidpointRounding.AwayFromZero) * dblSollVerdichtungsgrad * FaktorSollEinbaumenge, 2, MidpointRounding.AwayFromZero);
                     data.LblESoll.Text = data.BK.MischgutverbrauchE_S.Value.ToString("F2");
 
