@@ -195,7 +195,7 @@ Public Class clsLizenzProxy
 
         If bolLizenzenOnly = False Then
 
-            Call InitializeLizenzen()
+            Call ShowProxyKonfiguration()
 
         Else
 
@@ -214,9 +214,9 @@ Public Class clsLizenzProxy
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this opens the options dialog, not the licence wizard.
+    ''' Opens the options dialog, not the licence wizard.
     ''' </summary>
-    Private Sub InitializeLizenzen()
+    Private Sub ShowProxyKonfiguration()
 
         System.Windows.Forms.Application.DoEvents()
 

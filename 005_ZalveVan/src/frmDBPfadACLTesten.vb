@@ -89,8 +89,8 @@ Partial Public Class frmDBPfadACLTesten
         ' timestamp.
         txtMeldungAkt.Text = Now.ToShortDateString() & " " & Now.ToLongTimeString() & vbCrLf
 
-        Dim strAktPermission As modFileDirRights.AccessRightsDetail
-        strAktPermission = modFileDirRights.CheckAccountRights(strAktPfad)
+        Dim aktPermission As modFileDirRights.AccessRightsDetail
+        aktPermission = modFileDirRights.CheckAccountRights(strAktPfad)
         txtMeldungAkt.Text &= strAktPfad & " wurde getestet." & vbCrLf
         txtMeldungAkt.Refresh()
         Me.Cursor = Cursors.Default
@@ -98,13 +98,13 @@ Partial Public Class frmDBPfadACLTesten
         Dim tblAktPermission As DataTable
         ' The permission table is only built when the check reports the path in order; otherwise
         ' the tab turns red and the grid stays empty.
-        If strAktPermission.bolInOrdnung = True Then
+        If aktPermission.bolInOrdnung = True Then
             Me.Cursor = Cursors.WaitCursor
             tblAktPermission = New DataTable()
-            modFileDirRights.MakeAccountRightsTable(strAktPermission, tblAktPermission)
+            modFileDirRights.MakeAccountRightsTable(aktPermission, tblAktPermission)
             Me.Cursor = Cursors.Default
             ' Write access counts as present if either full control or write is set.
-            If (strAktPermission.bolFullControl = True Or strAktPermission.bolWrite = True) Then
+            If (aktPermission.bolFullControl = True Or aktPermission.bolWrite = True) Then
                 txtMeldungAkt.Text &= "Schreibzugriff vorhanden!"
                 Dim appSchreibrechte As New Infragistics.Win.Appearance
                 appSchreibrechte.BackColor = Color.Green

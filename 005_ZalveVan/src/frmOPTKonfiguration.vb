@@ -191,7 +191,7 @@ Public Class frmOPTKonfiguration
         strSYSProxyAuthType = 0
 
 
-        Dim tabUser As New DataTable
+        Dim tabProxy As New DataTable
         Dim strSQL As String
         Dim r As DataRow
 
@@ -202,7 +202,7 @@ Public Class frmOPTKonfiguration
 
         Try
             oleAdapter = New OleDb.OleDbDataAdapter(oleCommand)
-            oleAdapter.Fill(tabUser)
+            oleAdapter.Fill(tabProxy)
 
             oleAdapter.Dispose()
             oleCommand.Dispose()
@@ -219,16 +219,16 @@ Public Class frmOPTKonfiguration
 
         ' Only one proxy record is used. If rows exist, the first one is updated; otherwise a new
         ' row is added with a GUID string as IDProxy.
-        If tabUser.Rows.Count > 0 Then
+        If tabProxy.Rows.Count > 0 Then
 
-            r = tabUser.Rows(0)
+            r = tabProxy.Rows(0)
 
         Else
 
-            r = tabUser.NewRow
+            r = tabProxy.NewRow
 
             r("IDProxy") = Guid.NewGuid.ToString
-            tabUser.Rows.Add(r)
+            tabProxy.Rows.Add(r)
 
         End If
 
@@ -274,8 +274,8 @@ Public Class frmOPTKonfiguration
             oleAdapter.InsertCommand = oleCommandB.GetInsertCommand
             oleAdapter.UpdateCommand = oleCommandB.GetUpdateCommand
 
-            oleAdapter.Update(tabUser)
-            tabUser.AcceptChanges()
+            oleAdapter.Update(tabProxy)
+            tabProxy.AcceptChanges()
 
             oleCommandB.Dispose()
             oleAdapter.Dispose()
