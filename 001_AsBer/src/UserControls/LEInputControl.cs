@@ -418,7 +418,6 @@ namespace AsBer.UserControls
               data.LblAbzug.ForeColor = SystemColors.ControlText;
               data.LblAbzug.BackColor = Utils.ColorlKeineUebernahme;
               data.SpinEditorIstWert.BackColor = Utils.ColorlKeineUebernahme;
-              data.LblAbzug.Cursor = Cursors.Default;
               data.AbzugInfo = null;
               // This path returns early, so it runs SetAbzugLabel, SetSumAbzuege and AbzugChanged
               // itself.

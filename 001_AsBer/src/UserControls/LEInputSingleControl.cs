@@ -390,16 +390,9 @@ namespace AsBer.UserControls {
                             }
                         }
                         if (dblFactor == 0) {
-                            data.MGA.AbzugPSV = null;
-                            data.MGA.KeineUebernahmePSV = true;
-
-                            // Anzeige auf "k.Ü.!"
-                            data.LblAbzug.Text = "<html><b>k.Ü.!</b></html>";
-                            data.LblAbzug.ForeColor = System.Drawing.SystemColors.ControlText;
-                            data.LblAbzug.BackColor = Utils.ColorlKeineUebernahme;
                             data.SpinEditorIstWert.BackColor = Utils.ColorlKeineUebernahme;
                             // Marks the lot as not acceptable, so the shared handling at the end
-                            // of this method applies in this case.
+                            // of this method sets its model and "k.Ü.!" label.
                             KeineUebernahme = true;
                         }
                         else {
