@@ -187,7 +187,7 @@ Public Class RENBEDORService
         ' out of this method otherwise, which fails the call before anything is sent.
         If (strSYSProxyServer <> "") Then
             If (InStr(LCase(strSYSProxyServer), "https://") = 0) Then
-                strSYSProxyServer = Replace(strSYSProxyServer, "http://", "")
+                strSYSProxyServer = Replace(strSYSProxyServer, "http://", "", 1, -1, CompareMethod.Text)
                 strSYSProxyServer = "http://" & strSYSProxyServer
             End If
         

@@ -53,6 +53,21 @@ Public Class LizenzServerTests
     End Sub
 
     <Fact>
+    Public Sub Requests_GoThroughTheProxySetting_AlsoWithAnUpperCaseScheme()
+        strSYSProxyServer = "HTTP://proxy.example:8080"
+        Try
+            Using aktService As New RENBEDORService
+                Dim aktZiel As New Uri("http://license.example/Service3/Service3.asmx")
+                Dim aktAnfrage As Net.WebRequest = aktService.GetType().GetMethod("GetWebRequest", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(aktService, {aktZiel})
+
+                Assert.Equal(New Uri("http://proxy.example:8080/"), aktAnfrage.Proxy.GetProxy(aktZiel))
+            End Using
+        Finally
+            strSYSProxyServer = ""
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OnlineVerbindungTesten_ShowsThatTheConnectionCouldNotBeMade()
         Using frmTesten As New frmZalveVanTesten
             frmTesten.Show()
