@@ -8,7 +8,7 @@ Public Class clsGetVolumeInformation
     Private c_VolumeName As String
     Private c_FileSystemName As String
 
-    Declare Function GetDriveType Lib "kernel32.dll" Alias "GetDriveType" (ByVal lpRootPathName As String) As UInt32
+    Declare Function GetDriveType Lib "kernel32.dll" Alias "GetDriveTypeA" (ByVal lpRootPathName As String) As UInt32
     ''' <summary>
     ''' These are the codes GetDriveType returns, 0 through 6.
     ''' </summary>
@@ -20,7 +20,7 @@ Public Class clsGetVolumeInformation
     Public Const DRIVE_CDROM As Integer = 5
     Public Const DRIVE_RAMDISK As Integer = 6
     Private Declare Function GetVolumeInformation Lib "kernel32.dll" _
-        Alias "GetVolumeInformation" ( _
+        Alias "GetVolumeInformationA" ( _
         ByVal lpRootPathName As String, _
         ByVal lpVolumeNameBuffer As Text.StringBuilder, ByVal nVolumeNameSize As Integer, _
         ByRef lpVolumeSerialNumber As Integer, ByRef lpMaximumComponentLength As Integer, _
