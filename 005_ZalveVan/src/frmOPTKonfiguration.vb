@@ -183,6 +183,8 @@ Public Class frmOPTKonfiguration
             Exit Function
         End Try
 
+        Dim altProxy() As Object = {strSYSProxyServer, strSYSProxyUser, strSYSProxyPassword, strSYSProxyDomain, strSYSProxyAuthType}
+
         'Datenbank
         strSYSProxyServer = ""
         strSYSProxyUser = ""
@@ -209,6 +211,14 @@ Public Class frmOPTKonfiguration
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+            strSYSProxyServer = altProxy(0)
+            strSYSProxyUser = altProxy(1)
+            strSYSProxyPassword = altProxy(2)
+            strSYSProxyDomain = altProxy(3)
+            strSYSProxyAuthType = altProxy(4)
+            oleConnection.Close()
+            oleConnection.Dispose()
+            Return bolReturn
 
         Finally
 
@@ -282,6 +292,14 @@ Public Class frmOPTKonfiguration
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+            strSYSProxyServer = altProxy(0)
+            strSYSProxyUser = altProxy(1)
+            strSYSProxyPassword = altProxy(2)
+            strSYSProxyDomain = altProxy(3)
+            strSYSProxyAuthType = altProxy(4)
+            oleConnection.Close()
+            oleConnection.Dispose()
+            Return bolReturn
 
         Finally
 
@@ -290,8 +308,7 @@ Public Class frmOPTKonfiguration
         oleConnection.Close()
         oleConnection.Dispose()
 
-        ' True is returned once the connection has opened, even if reading or updating only showed
-        ' an error box, so the form still closes.
+        ' True is returned once the record has been read and written, so the form closes.
         bolReturn = True
 
         Return bolReturn
