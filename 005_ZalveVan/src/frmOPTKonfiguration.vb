@@ -75,7 +75,6 @@ Public Class frmOPTKonfiguration
         Dim tabAuthType As DataView
         Dim r As DataRow
         Dim ds As New DataSet
-        Dim liAuthType As Long
 
 
         ds.Tables.Add("tabAuthType")

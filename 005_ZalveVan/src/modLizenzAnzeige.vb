@@ -7,12 +7,12 @@ Module modLizenzAnzeige
     Public Function MakeLizenzAnzeigeMask(ByVal strKey As String) As String
         ' Dies ist die neue Variante, um die Lizenznummer anzuzeigen
         ' Erweiterung um FIT, Statistik- und BackupLizenz
-        Dim strLZDisplay, strLZ1, strLZ2, strLZ3, strLZ4, strLZ5, strLZ6 As String
+        Dim strLZ1, strLZ2, strLZ3, strLZ4, strLZ5, strLZ6 As String
 
         MakeLizenzAnzeigeMask = ""
         ' 29 is five 5-character blocks joined by four dashes; 35 adds a sixth block. Only the
         ' first and last blocks stay visible.
-        Select Case strKey.ToString.Length - 29
+        Select Case strKey.Length - 29
             Case 0
                 ' Normalversion
                 strLZ1 = strKey.Substring(0, 5)
