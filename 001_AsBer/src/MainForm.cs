@@ -253,7 +253,8 @@ namespace AsBer
         {
             DialogResult result = RadMessageBox.Show("Wollen Sie die Änderungen der aktuellen Datei speichern?", Utils.SoftwareName, MessageBoxButtons.YesNoCancel, RadMessageIcon.Question);
             // Cancel leaves the current data untouched and only closes the backstage view. Yes
-            // saves first, to the current file or via a dialog, before everything is reset.
+            // saves first, to the current file or via a dialog, before everything is reset; a
+            // cancelled or failed save leaves the data untouched.
             if (result == DialogResult.Cancel)
             {
                 ribbonBar.BackstageControl.Hide();
@@ -264,11 +265,13 @@ namespace AsBer
                 //SaveDaten
                 if (!string.IsNullOrEmpty(CurrentFileName))
                 {
-                    SaveData();
+                    if (!SaveData())
+                        return;
                 }
                 else
                 {
-                    SaveDataAs();
+                    if (!SaveDataAs())
+                        return;
                 }
             }
 
@@ -297,7 +300,7 @@ namespace AsBer
             }
         }
 
-        private void SaveDataAs()
+        private bool SaveDataAs()
         {
             using (SaveFileDialog saveFileDialog = new SaveFileDialog()
             {
@@ -308,12 +311,14 @@ namespace AsBer
                 if (saveFileDialog.ShowDialog(this) == DialogResult.OK)
                 {
                     CurrentFileName = saveFileDialog.FileName;
-                    SaveData();
+                    return SaveData();
                 }
             }
+
+            return false;
         }
 
-        private void SaveData()
+        private bool SaveData()
         {
             // The general-data model is the root object written to the file. Layers are attached
             // only if the overview control exists; otherwise m keeps whatever Schichten it already
@@ -324,10 +329,12 @@ namespace AsBer
                 m.Schichten = schichtOverview.SchichtModels;
             }
 
+            bool saved = true;
             try
             {
                 // File.Create overwrites an existing file of the same name completely. A failed
-                // serialization is reported, and the backstage view is closed either way.
+                // serialization is reported and returns false; the backstage view is closed either
+                // way.
                 using (var file = System.IO.File.Create(CurrentFileName))
                 {
                     Serializer.Serialize(file, m);
@@ -336,9 +343,11 @@ namespace AsBer
             catch (Exception ex)
             {
                 Utils.ShowErrorMessage("Fehler beim Speichern der Daten!\r\n" + ex?.ToString(), RadMessageIcon.Error);
+                saved = false;
             }
 
             ribbonBar.BackstageControl.Hide();
+            return saved;
         }
 
         private void BtnOpen_Click(object sender, EventArgs e)
@@ -356,7 +365,8 @@ namespace AsBer
                 else if (result == DialogResult.Yes)
                 {
                     //SaveDaten
-                    SaveData();
+                    if (!SaveData())
+                        return;
                 }
             }
 
@@ -567,8 +577,8 @@ namespace AsBer
         }
 
         /// <summary>
-        /// Cancel in the prompt keeps the form open. In every other case the window size is stored
-        /// in the user settings.
+        /// Cancel in the prompt, or a cancelled or failed save, keeps the form open. In every other
+        /// case the window size is stored in the user settings.
         /// </summary>
         private void MainForm_FormClosing(object sender, FormClosingEventArgs e)
         {
@@ -585,13 +595,20 @@ namespace AsBer
                 if (result == DialogResult.Yes)
                 {
                     //SaveDaten
+                    bool saved;
                     if (string.IsNullOrEmpty(CurrentFileName))
                     {
-                        SaveDataAs();
+                        saved = SaveDataAs();
                     }
                     else
                     {
-                        SaveData();
+                        saved = SaveData();
+                    }
+
+                    if (!saved)
+                    {
+                        e.Cancel = true;
+                        return;
                     }
                 }
             }

@@ -84,6 +84,12 @@ namespace AsBer.Tests
                 Ui.Type(Ui.Find<Control>(GeneralData(form), "tbStrasse"), "geändert");
                 Ui.Find<RadDropDownList>(GeneralData(form), "ddlBNLW").SelectedValue = 1L;
                 AddLayers(form, 1);
+                // Yes with a save that fails keeps the changed project: no file is opened over it.
+                form.CurrentFileName = Path.Combine(TempProjectFile(), "Projekt.fsvaab");
+                var failed = Ui.Run(() => Ui.Call(form, "BtnOpen_Click"), Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.OK), Ui.FileName(file));
+                Assert.Contains("Fehler beim Speichern der Daten!", failed[1]);
+                Assert.Equal("geändert", Text(form, "tbStrasse"));
+
                 var seen = Ui.Run(() => Ui.Call(form, "BtnOpen_Click"), Ui.Press(DialogResult.No), Ui.FileName(file));
 
                 Assert.Contains("Wollen Sie die Änderungen der aktuellen Datei speichern?", seen[0]);
@@ -106,9 +112,17 @@ namespace AsBer.Tests
             {
                 Ui.Type(Ui.Find<Control>(GeneralData(form), "tbStrasse"), "L 201");
                 Ui.Find<RadDropDownList>(GeneralData(form), "ddlStrassentyp").SelectedValue = 2L;
-                form.CurrentFileName = TempProjectFile();
                 AddLayers(form, 5);
                 Assert.False(Enabled(form, "btnSchichtAdd"));
+
+                // Yes with the save dialog cancelled, and closing with Yes and a save that fails,
+                // keep the project and the window.
+                Ui.Run(() => Ui.Call(form, "BtnNew_Click"), Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.Cancel));
+                form.CurrentFileName = Path.Combine(TempProjectFile(), "Projekt.fsvaab");
+                var seen = Ui.Run(form.Close, Ui.Press(DialogResult.Yes), Ui.Press(DialogResult.OK));
+                Assert.Contains("Fehler beim Speichern der Daten!", seen[1]);
+                Assert.True(form.Visible);
+                Assert.Equal(("L 201", 5), (Text(form, "tbStrasse"), Layers(form).SchichtModels.Count));
 
                 Ui.Run(() => Ui.Call(form, "BtnNew_Click"), Ui.Press(DialogResult.No));
 
